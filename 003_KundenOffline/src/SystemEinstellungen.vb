@@ -1,0 +1,26 @@
+Public Class SystemEinstellungen
+
+    Public result As DialogResult
+
+    Private Sub SystemEinstellungen_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Me.VersArtTableAdapter.Fill(Me.Db_auf_Auftrag.VersArt)
+
+    End Sub
+
+    Private Sub VASpei_Click(sender As System.Object, e As System.EventArgs) Handles VASpei.Click
+        Try
+            Me.VersArtTableAdapter.Update(Me.Db_auf_Auftrag.VersArt)
+        Catch ex As Exception
+            MsgBox("Datenfehler, bitte korrigieren")
+        End Try
+
+        ' Setting DialogResult closes the modal dialog, also after a failed save.
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+    End Sub
+
+    Private Sub VAVerwerf_Click(sender As System.Object, e As System.EventArgs) Handles VAVerwerf.Click
+        ' ClearBeforeFill is set, so refilling replaces every edited row with the stored data.
+        Me.VersArtTableAdapter.Fill(Me.Db_auf_Auftrag.VersArt)
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+    End Sub
+End Class
