@@ -7,7 +7,7 @@ Partial Public Class StartMenu
     ''' </summary>
     Public su1(110), su2(1000) As String
     Public suind1(110), suind2(1000) As Integer
-    Public mcl As New sftp.Class1
+    Public mcl As New sftp.SftpSession
     ''' <summary>
     ''' Index 0 is left empty so that index 1 is Sunday, which lines up with the 1-based,
     ''' Sunday-first numbering of VB's Weekday function.

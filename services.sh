@@ -1,0 +1,33 @@
+#!/usr/bin/env bash
+# Installs (Debian packages) and starts the local services the jobs talk to, on 127.0.0.1 only:
+# sshd (SFTP, port 22), an FTP server (port 2121), an SMTP sink (port 2525, keeps each message
+# in /srv/kunden/mail), CUPS with the cups-pdf printer "PDF" and an X display :99.
+# Running it twice is harmless.
+set -e
+pkgs="openssh-server python3-pyftpdlib python3-aiosmtpd cups printer-driver-cups-pdf xvfb sqlite3 poppler-utils"
+missing=$(for p in $pkgs; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
+[ -z "$missing" ] || DEBIAN_FRONTEND=noninteractive apt-get install -y -q $missing >/dev/null
+
+# SFTP: user kunde with the password SftpSession sends
+id kunde >/dev/null 2>&1 || useradd -m -s /bin/sh kunde
+echo 'kunde:SFTP_PASSWORD_PLACEHOLDER' | chpasswd
+mkdir -p /srv/kunden/sftp /srv/kunden/ftp /srv/kunden/mail /run/sshd
+chown kunde /srv/kunden/sftp
+pgrep -x sshd >/dev/null || /usr/sbin/sshd -o ListenAddress=127.0.0.1 -o PasswordAuthentication=yes
+
+# FTP: user ftpkunde with the password FtpClient sends
+pgrep -f pyftpdlib >/dev/null || nohup /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -u ftpkunde -P '<FTP_PASSWORD>' \
+    -d /srv/kunden/ftp -w >/var/log/kunden-ftp.log 2>&1 &
+
+# SMTP sink
+pgrep -f 'aiosmtpd' >/dev/null || nohup /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 \
+    -c aiosmtpd.handlers.Mailbox /srv/kunden/mail >/var/log/kunden-smtp.log 2>&1 &
+
+# Printer: cups-pdf as "PDF"
+pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
+for i in $(seq 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
+
+# Display
+pgrep -x Xvfb >/dev/null || nohup Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+sleep 1
