@@ -181,7 +181,7 @@ Public Class SftpSession
         Dim fs As System.IO.FileStream = Nothing
 
         Try
-            fs = New System.IO.FileStream(LocalPfad.Trim("/", "\") + "/" + ServerFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            fs = New System.IO.FileStream(LocalPfad.TrimEnd("/", "\") + "/" + ServerFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
             sftp.UploadFile(fs, FPfad + "/" + ServerFileName)
             fs.Close()

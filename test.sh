@@ -1,0 +1,14 @@
+#!/usr/bin/env bash
+# Installs what the build and the tests need, starts the local services, builds and runs the tests.
+set -e
+cd "$(dirname "$0")"
+command -v mono >/dev/null || DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete >/dev/null
+./services.sh
+dotnet build tests/Tests.vbproj -c Release -nologo -v q
+export DISPLAY=:99 MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
+runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/*/tools | tail -1)
+set +e
+mono "$runner/nunit3-console.exe" tests/bin/Release/net48/Tests.dll --workers=1 --result=tests/bin/TestResult.xml "$@"
+rc=$?
+sed -n 's/.*<test-run [^>]* passed="\([0-9]*\)" failed="\([0-9]*\)".*/\1 passed, \2 failed/p' tests/bin/TestResult.xml
+exit $rc
