@@ -251,11 +251,11 @@ Partial Public Class StartMenu
                 ' Saturday. If ADat is a Friday, the next day is a Saturday, so 3 days are added
                 ' and the target is Monday. If ADat is a Saturday, 2 days are added, which also
                 ' gives Monday.
-                Zter = DateAdd(DateInterval.Day, 1, ADat.Text)
+                Zter = DateAdd(DateInterval.Day, 1, CDate(ADat.Text))
                 If Weekday(Zter) = 1 Then
-                    Zter = DateAdd(DateInterval.Day, 2, ADat.Text)
+                    Zter = DateAdd(DateInterval.Day, 2, CDate(ADat.Text))
                 ElseIf Weekday(Zter) = 7 Then
-                    Zter = DateAdd(DateInterval.Day, 3, ADat.Text)
+                    Zter = DateAdd(DateInterval.Day, 3, CDate(ADat.Text))
                 End If
                 ZTermin.Text = Format(Zter, "dd.MM.yyyy")
                 WoTa.Text = wt(Weekday(Zter))

@@ -25,6 +25,7 @@ Partial Public Class StartMenu
     Public DBVTab As New ADODB.Recordset
     Public rs2 As New ADODB.Recordset
     Public LKZTab As New ADODB.Recordset
+    Public LaenderKz As db_auf_off.LaenderKzDataTable
     Public EAdrFilt As String = "(Name1 LIKE '*') "
     ''' <summary>
     ''' Each array holds 21 entries, 0 to 20.
@@ -42,6 +43,8 @@ Partial Public Class StartMenu
 
     Public Sub New()
         InitializeComponent()
+        ELDEDEXNr = MEXNr
+        LaenderKz = Db_auf_off.LaenderKz
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

@@ -412,13 +412,13 @@ weiter:
             Catch ex As Exception
 
             End Try
-            ' The first order whose ELDEDEXNr starts with "Gener" reveals the navigation
+            ' The first order whose MEXNr starts with "Gener" reveals the navigation
             ' controls, and the scan stops there. Shorter values are skipped and unreadable ones
             ' are ignored.
             While Not AuftTab.EOF
                 Try
-                    If AuftTab.Fields("ELDEDEXNr").Value.ToString.Length >= 5 Then
-                        If AuftTab.Fields("ELDEDEXNr").Value.ToString.Substring(0, 5) = "Gener" Then
+                    If AuftTab.Fields("MEXNr").Value.ToString.Length >= 5 Then
+                        If AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) = "Gener" Then
                             izurueck.Visible = True
                             ivor.Visible = True
                             Label40.Visible = True

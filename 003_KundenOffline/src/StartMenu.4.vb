@@ -280,7 +280,7 @@ fehler:
                         End If
                         ' Single quotes in the number are doubled so they stay inside the SQL
                         ' string literal.
-                        AuftTab.Open("Select * from Auftrag where ELDEDEXNr=" + "'" + Replace(txts(0), "'", "''") + "'", System.Reflection.Missing.Value, CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockUnspecified, -1)
+                        AuftTab.Open("Select * from Auftrag where MEXNr=" + "'" + Replace(txts(0), "'", "''") + "'", System.Reflection.Missing.Value, CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockUnspecified, -1)
                         ' A line whose number matches no order is skipped without any message.
                         If AuftTab.EOF Then
                             '************ Verbindung kann nicht gefunden werden!!!! *****************

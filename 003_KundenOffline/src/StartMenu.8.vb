@@ -11,12 +11,12 @@ Partial Public Class StartMenu
     Public Sub Einlesen()
         Dim a As Integer
 
-        ELDEDEXNr.Text = AuftTab.Fields("ELDEDEXNr").Value()
+        ELDEDEXNr.Text = AuftTab.Fields("MEXNr").Value()
         aend_gen = False
 
         ' The length check keeps Substring(0, 5) from throwing on shorter numbers. A number
         ' starting with "Gener" is cleared and the form unlocked for new input.
-        If AuftTab.Fields("ELDEDEXNr").Value.ToString.Length >= 5 Then
+        If AuftTab.Fields("MEXNr").Value.ToString.Length >= 5 Then
             If ELDEDEXNr.Text.Substring(0, 5) = "Gener" Then
                 ELDEDEXNr.Text = ""
                 aend_gen = True
@@ -187,7 +187,7 @@ Partial Public Class StartMenu
         ' State 1 is adStateOpen. The recordset must be closed before it can be opened again.
         If AbholTab.State = 1 Then AbholTab.Close()
         ' Single quotes are doubled so the number stays one SQL string literal.
-        AbholTab.Open("Select * from Abholung where ELDEDEXNr='" + ELDEDEXNr.Text.Replace("'", "''") + "'")
+        AbholTab.Open("Select * from Abholung where MEXNr='" + ELDEDEXNr.Text.Replace("'", "''") + "'")
         ' An existing pickup record means the order is sent, not just saved.
         If AbholTab.EOF = False Then
             AbID.Text = AbLeer(AbholTab.Fields("AbID").Value)
@@ -386,11 +386,11 @@ Partial Public Class StartMenu
                 ' The proposed date is the next working day after ADat. From a Friday, the next
                 ' day is a Saturday, so 3 days are added to reach Monday. From a Saturday, the
                 ' next day is a Sunday, so 2 days are added to reach Monday.
-                DatAdd = DateAdd(DateInterval.Day, 1, ADat.Text)
+                DatAdd = DateAdd(DateInterval.Day, 1, CDate(ADat.Text))
                 If Weekday(DatAdd, FirstDayOfWeek.Sunday) = 1 Then
-                    DatAdd = DateAdd(DateInterval.Day, 2, ADat.Text)
+                    DatAdd = DateAdd(DateInterval.Day, 2, CDate(ADat.Text))
                 ElseIf Weekday(DatAdd, FirstDayOfWeek.Sunday) = 7 Then
-                    DatAdd = DateAdd(DateInterval.Day, 3, ADat.Text)
+                    DatAdd = DateAdd(DateInterval.Day, 3, CDate(ADat.Text))
                 End If
                 ZTermin.Text = Format(DatAdd, "dd.MM.yyyy")
                 WoTa.Text = wt(Weekday(DatAdd))
