@@ -60,6 +60,7 @@ Partial Public Class StartMenu
         On Error GoTo fehler
         Dim newdb As String
         newdb = (DBPfad + DBName) & ".temp"
+        CreateObject("JRO.JetEngine").CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + DBPfad + DBName + ";Jet OLEDB:Database Password=<db-password>;", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + newdb + ";Jet OLEDB:Database Password=<db-password>;")
         ' The old file is deleted first because Rename fails when the target name already exists.
         ' Any error in these steps jumps to the message below.
         Kill(DBPfad + DBName)
