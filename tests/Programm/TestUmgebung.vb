@@ -47,6 +47,8 @@ Public Module Umgebung
         Dim bereit As New ManualResetEvent(False)
         Dim t As New Thread(
             Sub()
+                Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                Thread.CurrentThread.CurrentUICulture = Thread.CurrentThread.CurrentCulture
                 anker = New Form()
                 anker.CreateControl()
                 Dim uhr As New System.Windows.Forms.Timer With {.Interval = 100}
