@@ -221,7 +221,7 @@ Partial Public Class db_auf_off
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
-            Me.columnELDEDEXNr = MyBase.Columns("ELDEDEXNr")
+            Me.columnELDEDEXNr = MyBase.Columns("MEXNr")
             Me.columnRef1 = MyBase.Columns("Ref1")
             Me.columnRef2 = MyBase.Columns("Ref2")
             Me.columnANr = MyBase.Columns("ANr")
@@ -287,7 +287,7 @@ Partial Public Class db_auf_off
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Private Sub InitClass()
-            Me.columnELDEDEXNr = New Global.System.Data.DataColumn("ELDEDEXNr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnELDEDEXNr = New Global.System.Data.DataColumn("MEXNr", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnELDEDEXNr)
             Me.columnRef1 = New Global.System.Data.DataColumn("Ref1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRef1)
