@@ -1,5 +1,4 @@
 -- Schema and first-start data of the order database ELDEDEXAuft.mdb (SQLite).
--- Text defaults are written in double quotes, the form the start reads them in.
 
 CREATE TABLE DBVersion (DBVersion VARCHAR(10));
 
@@ -20,9 +19,9 @@ CREATE TABLE Auftrag (
   SendKZ BIT DEFAULT 0, SendKZ2 BIT DEFAULT 0,
   NotizK VARCHAR(90), NotizE VARCHAR(90),
   POD_Datum DATETIME, POD_Zeit DATETIME, POD_Name VARCHAR(50), POD_Status VARCHAR(50),
-  Reserve VARCHAR(50), inhalt VARCHAR(50) DEFAULT "Dokumente", Preis DOUBLE,
+  Reserve VARCHAR(50), inhalt VARCHAR(50) DEFAULT 'Dokumente', Preis DOUBLE,
   DeuEng BIT DEFAULT 0, Email VARCHAR(50),
-  UmstText1 VARCHAR(30), UmstText2 VARCHAR(30), Zoll VARCHAR(15) DEFAULT "Empfänger");
+  UmstText1 VARCHAR(30), UmstText2 VARCHAR(30), Zoll VARCHAR(15) DEFAULT 'Empfänger');
 
 CREATE TABLE Abholung (
   MEXNr VARCHAR(20) NOT NULL PRIMARY KEY, AbID VARCHAR(30),
