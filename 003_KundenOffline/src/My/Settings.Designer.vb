@@ -331,6 +331,15 @@ Namespace My
                 Me("Zielname2Auto") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8089/preis")>  _
+        Public ReadOnly Property PreisUrl() As String
+            Get
+                Return CType(Me("PreisUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
