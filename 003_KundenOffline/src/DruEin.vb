@@ -23,6 +23,7 @@ Public Class DruEin
         SMTPUser.Text = StartMenu.SmtpUser
         SMTPPostfach.Text = StartMenu.SmtpAbs
         SmtpSSL.Checked = StartMenu.SmtpSSL
+        SmtpPort.Text = StartMenu.SmtpPort
 
         'OptionenNeu
         VSDruck.Checked = My.Settings.VSDruck
@@ -99,8 +100,8 @@ Public Class DruEin
                 ' The stored password goes through EnKrypt before being compared with the plain
                 ' text, and through Krypt before being stored. Any exception here skips only the
                 ' password, and the remaining values are still saved.
-                If EnKrypt(My.Computer.Registry.GetValue(StartMenu.hkey, "SmtpPw", Nothing), "<CRYPT_KEY>") <> SMTPPw.Text Then
-                    My.Computer.Registry.SetValue(StartMenu.hkey, "SmtpPw", Krypt(SMTPPw.Text, "<CRYPT_KEY>"))
+                If EnKrypt(My.Computer.Registry.GetValue(StartMenu.hkey, "SmtpPw", Nothing), "<encryption-key>") <> SMTPPw.Text Then
+                    My.Computer.Registry.SetValue(StartMenu.hkey, "SmtpPw", Krypt(SMTPPw.Text, "<encryption-key>"))
                 End If
             Catch ex As Exception
             End Try
@@ -199,7 +200,6 @@ Public Class DruEin
         Dim Empf As String
         Dim smtp As New System.Net.Mail.SmtpClient
         Dim Mail As New System.Net.Mail.MailMessage
-        Dim i As Integer
 
         Spei_Registry()
         ' This constructor already adds a fixed recipient, so the test goes to that address and to
@@ -218,29 +218,12 @@ Public Class DruEin
         End Try
 
         Mail.Subject = "Test EMail-Versand"
-        Mail.Body = ""
-        If StartMenu.TextVor IsNot Nothing Then
-            For i = 0 To StartMenu.TextVor.Length - 1
-                Mail.Body = Mail.Body & StartMenu.TextVor(i) & vbNewLine
-            Next
-        End If
-        Mail.Body = Mail.Body & vbNewLine & "http://www.versand.example/tracktrace.php?SendNr=xxxxxxx" & vbNewLine & vbNewLine
-        If StartMenu.TextNach IsNot Nothing Then
-            For i = 0 To StartMenu.TextNach.Length - 1
-                Mail.Body = Mail.Body & StartMenu.TextNach(i) & vbNewLine
-            Next
-        End If
+        Mail.Body = MailText(StartMenu.TextVor, TrackLink & "xxxxxxx", StartMenu.TextNach)
 
 
         ' The port converts to Integer here. Spei_Registry above has already replaced a
         ' non-numeric port with 25.
-        smtp = New System.Net.Mail.SmtpClient(SMTPServer.Text, SmtpPort.Text)
-        smtp.DeliveryMethod = Net.Mail.SmtpDeliveryMethod.Network
-        smtp.EnableSsl = SmtpSSL.Checked
-        ' Credentials is assigned after UseDefaultCredentials, so the entered user and password
-        ' are the ones used.
-        smtp.UseDefaultCredentials = True
-        smtp.Credentials = New System.Net.NetworkCredential(SMTPUser.Text, SMTPPw.Text)
+        smtp = SmtpVerb(SMTPServer.Text, SmtpPort.Text, SmtpSSL.Checked, SMTPUser.Text, SMTPPw.Text)
         Try
             smtp.Send(Mail)
             MsgBox("E-Mail Test erfolgreich")
