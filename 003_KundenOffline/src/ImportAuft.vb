@@ -646,7 +646,7 @@ sprung:
             ' Printing runs only for numbers drawn from VersArt, and only when both print options
             ' are checked.
             If Not (AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) = "Gener") And DruEin.VSDruck.Checked = True And DruVor.Checked = True Then
-                Call Dru_Vers(DruVor.Checked)
+                Call StartMenu.Dru_Versschein(AuftTab, Nothing, DruVor.Checked, My.Settings.LabelDr, print1, expl1)
             End If
             AuftTab.Update()
         Next sa
