@@ -111,6 +111,14 @@ Partial Module Module1
         Return txt.ToUpper.Replace("Ä", "A").Replace("Ö", "O").Replace("Ü", "U")
     End Function
 
+    ' Zeile i oben anzeigen, markieren und als Treffer vormerken
+    Private Sub Zeige(ByVal grid As DataGridView, ByVal i As Integer)
+        grid.FirstDisplayedScrollingRowIndex = i
+        grid.ClearSelection()
+        grid.Rows(i).Selected = True
+        eplz1 = grid.Item(1, i).Value.ToString : eort1 = grid.Item(2, i).Value.ToString
+    End Sub
+
     Public Sub eplz_change(ByVal plz As TextBox, ByVal land As ComboBox, ByVal ort As TextBox, ByVal grid As DataGridView, ByVal naechst As Control)
         Dim i As Integer
         Dim plz2 As String
@@ -134,17 +142,13 @@ Partial Module Module1
         grid.Visible = True
         For i = im1 To grid.Rows.Count - 1
             If Left(grid.Item(1, i).Value.ToString, plz.Text.Length) = plz.Text Then
-                grid.FirstDisplayedScrollingRowIndex = i
-                grid.FirstDisplayedCell.Selected = True
-                eort1 = grid.Item(2, i).Value.ToString : eplz1 = grid.Item(1, i).Value.ToString
+                Zeige(grid, i)
                 ' Eine vollständige PLZ mit nur einem Ort wird gleich übernommen.
-                If i < grid.Rows.Count - 1 And plz.Text.Length = 5 Then
-                    If grid.Item(1, i + 1).Value.ToString <> plz.Text Then
-                        grid.Visible = False
-                        ort.Text = grid.Item(2, i).Value.ToString
-                        eort1 = "" : eplz1 = ""
-                        naechst.Focus()
-                    End If
+                If plz.Text.Length = 5 AndAlso (i = grid.Rows.Count - 1 OrElse grid.Item(1, i + 1).Value.ToString <> plz.Text) Then
+                    grid.Visible = False
+                    ort.Text = grid.Item(2, i).Value.ToString
+                    eort1 = "" : eplz1 = ""
+                    naechst.Focus()
                 End If
                 Exit For
             End If
@@ -162,25 +166,21 @@ Partial Module Module1
         im1 = 0 : eort1 = "" : eplz1 = ""
     End Sub
 
+    ''' <summary>
+    ''' Auf/Ab blättert in der offenen Liste, Enter geht zum nächsten Feld (beim Verlassen gilt
+    ''' der vorgemerkte Treffer).
+    ''' </summary>
     Public Sub eplzeortkey(ByVal e As KeyEventArgs, ByVal grid As DataGridView, ByVal naechst As Control)
+        Dim i As Integer
         If e.KeyValue = Keys.Enter Then
             naechst.Focus()
         ElseIf grid.Visible Then
-            If e.KeyValue = Keys.Down Then
-                If grid.FirstDisplayedScrollingRowIndex < grid.Rows.Count - 1 Then
-                    grid.FirstDisplayedScrollingRowIndex = grid.FirstDisplayedScrollingRowIndex + 1
-                    grid.FirstDisplayedCell.Selected = True
-                    eplz1 = grid.Item(1, grid.FirstDisplayedScrollingRowIndex).Value.ToString
-                    eort1 = grid.Item(2, grid.FirstDisplayedScrollingRowIndex).Value.ToString
-                End If
-            ElseIf e.KeyValue = Keys.Up Then
-                If grid.FirstDisplayedScrollingRowIndex > 0 Then
-                    grid.FirstDisplayedScrollingRowIndex = grid.FirstDisplayedScrollingRowIndex - 1
-                    grid.FirstDisplayedCell.Selected = True
-                    eplz1 = grid.Item(1, grid.FirstDisplayedScrollingRowIndex).Value.ToString
-                    eort1 = grid.Item(2, grid.FirstDisplayedScrollingRowIndex).Value.ToString
-                    e.Handled = True
-                End If
+            If grid.SelectedRows.Count > 0 Then i = grid.SelectedRows(0).Index Else i = grid.FirstDisplayedScrollingRowIndex
+            If e.KeyValue = Keys.Down And i < grid.Rows.Count - 1 Then
+                Zeige(grid, i + 1)
+            ElseIf e.KeyValue = Keys.Up And i > 0 Then
+                Zeige(grid, i - 1)
+                e.Handled = True
             End If
         End If
     End Sub
@@ -214,9 +214,7 @@ Partial Module Module1
             ort2 = Ohne_Umlaut(grid.Item(2, i).Value.ToString)
             l = Math.Min(ort2.Length, ortsuch.Length)
             If ort2.Substring(0, l) = ortsuch Then
-                grid.FirstDisplayedScrollingRowIndex = i
-                grid.FirstDisplayedCell.Selected = True
-                eplz1 = grid.Item(1, i).Value.ToString : eort1 = grid.Item(2, i).Value.ToString
+                Zeige(grid, i)
                 Exit For
             ElseIf ort2.Substring(0, l) > ortsuch Then
                 grid.Visible = False
@@ -295,8 +293,6 @@ Partial Module Module1
         Dim smtp As New System.Net.Mail.SmtpClient(server, port)
         smtp.DeliveryMethod = Net.Mail.SmtpDeliveryMethod.Network
         smtp.EnableSsl = ssl
-        ' Credentials nach UseDefaultCredentials, damit Benutzer und Passwort gelten.
-        smtp.UseDefaultCredentials = True
         smtp.Credentials = New System.Net.NetworkCredential(user, pw)
         Return smtp
     End Function
