@@ -8,7 +8,7 @@ Partial Module Module1
     Public EADr_Ind As Integer
     Public AAdr_ind As Integer
     Public docname As String
-    Public rs As New ADODB.Recordset
+    Public rs As ADODB.Recordset
     ' PLZ/Ort-Suche: Startzeilen in OrteD, vorgemerkter Treffer, 0 = nach PLZ / 1 = nach Ort sortiert
     Public im1, im2 As Integer
     Public eplz1, eort1 As String
