@@ -11,7 +11,7 @@ missing=$(for p in $pkgs; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 # SFTP: user kunde with the password SftpSession sends
 id kunde >/dev/null 2>&1 || useradd -m -s /bin/sh kunde
 echo 'kunde:SFTP_PASSWORD_PLACEHOLDER' | chpasswd
-mkdir -p /srv/kunden/sftp /srv/kunden/ftp /srv/kunden/mail /run/sshd
+mkdir -p /srv/kunden/sftp /srv/kunden/ftp /srv/kunden/mail/tmp /srv/kunden/mail/new /srv/kunden/mail/cur /run/sshd
 chown kunde /srv/kunden/sftp
 pgrep -x sshd >/dev/null || /usr/sbin/sshd -o ListenAddress=127.0.0.1 -o PasswordAuthentication=yes
 

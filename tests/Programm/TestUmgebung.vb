@@ -17,7 +17,7 @@ Public Module Umgebung
     Private anker As Form
 
     ''' <summary>The program's default form instances; only valid inside Tu.</summary>
-    Public ReadOnly Property F As Kunden_Offline.My.MyProject.MyForms
+    Friend ReadOnly Property F As Kunden_Offline.My.MyProject.MyForms
         Get
             Return Kunden_Offline.My.MyProject.Forms
         End Get
@@ -51,6 +51,7 @@ Public Module Umgebung
                 Thread.CurrentThread.CurrentUICulture = Thread.CurrentThread.CurrentCulture
                 anker = New Form()
                 anker.CreateControl()
+                Dim h = anker.Handle
                 Dim uhr As New System.Windows.Forms.Timer With {.Interval = 100}
                 AddHandler uhr.Tick, AddressOf Antworte
                 AddHandler Application.ThreadException, Sub(s, ev) Meldungen.Add("Ausnahme: " & ev.Exception.ToString())
