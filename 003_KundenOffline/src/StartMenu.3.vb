@@ -375,22 +375,22 @@ weiter:
         Next
 
         ELand.DataSource = LKZBinding
-        ELand.DisplayMember = "LaenderKZ"
+        ELand.DisplayMember = "Bezeich"
         ELand.ValueMember = "Bezeich"
         ELand.Text = "Deutschland"
 
         AbLand.DataSource = ALKZBinding
-        AbLand.DisplayMember = "LaenderKZ"
+        AbLand.DisplayMember = "Bezeich"
         AbLand.ValueMember = "Bezeich"
         AbLand.Text = "Deutschland"
 
 
         EAdrNeu.ELKZ.DataSource = LKZBinding
-        EAdrNeu.ELKZ.DisplayMember = "LaenderKZ"
+        EAdrNeu.ELKZ.DisplayMember = "Bezeich"
         EAdrNeu.ELKZ.ValueMember = "Bezeich"
 
         AAdrNeu.ALKZ.DataSource = LKZBinding
-        AAdrNeu.ALKZ.DisplayMember = "LaenderKZ"
+        AAdrNeu.ALKZ.DisplayMember = "Bezeich"
         AAdrNeu.ALKZ.ValueMember = "Bezeich"
 
         Absend.SelectedIndex = 0

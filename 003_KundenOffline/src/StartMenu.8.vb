@@ -493,7 +493,7 @@ Partial Public Class StartMenu
             ' Without pickup, the extra first page is dropped and the sender data comes from the
             ' selected Absend row.
             If TabControl1.TabPages.Count = 2 Then
-                TabControl1.TabPages.RemoveAt(0)
+                TabControl1.TabPages.RemoveAt(0) : TabPage1.Show()
             End If
             APlz.Text = Absender.AAdr_Anz("PLZ", Absend.SelectedIndex).Value
             ALand.Text = Absender.AAdr_Anz("LKZ", Absend.SelectedIndex).Value

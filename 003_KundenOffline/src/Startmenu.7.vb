@@ -300,7 +300,7 @@ weiter1:
         aend = False
         aend_alt = False
         ' The check on two pages keeps a second reset from removing the remaining page.
-        If TabControl1.TabPages.Count = 2 Then TabControl1.TabPages.RemoveAt(0)
+        If TabControl1.TabPages.Count = 2 Then TabControl1.TabPages.RemoveAt(0) : TabPage1.Show()
         Opt_aus()
         VArt.Focus()
         Speichern.Text = "Speichern"
