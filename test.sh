@@ -5,7 +5,9 @@ cd "$(dirname "$0")"
 command -v mono >/dev/null || DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete >/dev/null
 ./services.sh
 dotnet build tests/Tests.vbproj -c Release -nologo -v q
-export LANG=de_DE.UTF-8 DISPLAY=:99 MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
+# the program's registry values and data of a test run stay in a folder of their own
+export MONO_REGISTRY_PATH=${MONO_REGISTRY_PATH:-$(mktemp -d)}
+export LANG=de_DE.UTF-8 DISPLAY=${DISPLAY:-:99} MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
 runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/*/tools | tail -1)
 set +e
 mono "$runner/nunit3-console.exe" tests/bin/Release/net48/Tests.dll --workers=1 --result=tests/bin/TestResult.xml "$@"
