@@ -8,7 +8,7 @@ Imports Mono.Data.Sqlite
 Public Module Umgebung
     Public ReadOnly Daten As String = Path.Combine(Path.GetTempPath(), "KundenOfflineTest") & "/"
     Public ReadOnly Export As String = Daten & "export/"
-    Public Const SftpOrdner As String = "/srv/kunden/sftp/test"
+    Public ReadOnly SftpOrdner As String = "/srv/kunden/sftp/test" & Process.GetCurrentProcess().Id
     Public Const KundenNr As String = "4711"
     ''' <summary>The texts of the dialogs answered so far, in order.</summary>
     Public ReadOnly Meldungen As New List(Of String)
