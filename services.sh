@@ -1,9 +1,11 @@
 #!/usr/bin/env bash
 # Installs (Debian packages) and starts the local services the jobs talk to, on 127.0.0.1 only:
 # sshd (SFTP, port 22), an FTP server (port 2121), an SMTP sink (port 2525, keeps each message
-# in /srv/kunden/mail), CUPS with the cups-pdf printer "PDF" and an X display :99.
+# in /srv/kunden/mail), CUPS with the cups-pdf printer "PDF", the price-service stand-in (port 8089)
+# and an X display :99.
 # Running it twice is harmless.
 set -e
+cd "$(dirname "$0")"
 pkgs="openssh-server python3-pyftpdlib python3-aiosmtpd cups printer-driver-cups-pdf xvfb sqlite3 poppler-utils"
 missing=$(for p in $pkgs; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 [ -z "$missing" ] || DEBIAN_FRONTEND=noninteractive apt-get install -y -q $missing >/dev/null
@@ -27,6 +29,12 @@ pgrep -f 'aiosmtpd' >/dev/null || nohup /usr/bin/python3 -m aiosmtpd -n -l 127.0
 pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
 for i in $(seq 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
+
+# Price service stand-in
+if ! pgrep -f Preisdienst.exe >/dev/null; then
+    dotnet build stubs/Preisdienst/Preisdienst.vbproj -c Release -nologo -v q >/dev/null
+    nohup mono stubs/Preisdienst/bin/Release/net48/Preisdienst.exe 8089 >/var/log/kunden-preis.log 2>&1 &
+fi
 
 # Display
 pgrep -x Xvfb >/dev/null || nohup Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &

@@ -27,6 +27,11 @@ Public Class Form4
     End Sub
 
 
+    ' Mono's ShowDialog leaves a form disabled that was shown and hidden before
+    Private Sub Form4_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        BeginInvoke(Sub() Enabled = True)
+    End Sub
+
     Private Sub Form4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Focus only works on a visible control.
         Me.Show()
