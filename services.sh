@@ -6,9 +6,12 @@
 # Running it twice is harmless.
 set -e
 cd "$(dirname "$0")"
-pkgs="openssh-server python3-pyftpdlib python3-aiosmtpd cups printer-driver-cups-pdf xvfb sqlite3 poppler-utils"
+pkgs="locales openssh-server python3-pyftpdlib python3-aiosmtpd cups printer-driver-cups-pdf xvfb sqlite3 poppler-utils"
 missing=$(for p in $pkgs; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 [ -z "$missing" ] || DEBIAN_FRONTEND=noninteractive apt-get install -y -q $missing >/dev/null
+
+# The program runs in German (de_DE.UTF-8); its text files are read in that locale's encoding
+locale -a 2>/dev/null | grep -qi '^de_DE.utf8' || { sed -i 's/^# *de_DE.UTF-8/de_DE.UTF-8/' /etc/locale.gen; locale-gen >/dev/null; }
 
 # SFTP: user kunde with the password SftpSession sends
 id kunde >/dev/null 2>&1 || useradd -m -s /bin/sh kunde

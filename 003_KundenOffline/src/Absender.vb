@@ -4,8 +4,8 @@ Public Class Absender
     Public result As DialogResult
 
     ' Mono's ShowDialog leaves a form disabled that was shown and hidden before
-    Private Sub Absender_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        BeginInvoke(Sub() Enabled = True)
+    Private Sub Absender_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Visible Then BeginInvoke(Sub() Enabled = True)
     End Sub
 
     Private Sub Absender_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

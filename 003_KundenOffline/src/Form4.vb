@@ -28,8 +28,8 @@ Public Class Form4
 
 
     ' Mono's ShowDialog leaves a form disabled that was shown and hidden before
-    Private Sub Form4_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        BeginInvoke(Sub() Enabled = True)
+    Private Sub Form4_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Visible Then BeginInvoke(Sub() Enabled = True)
     End Sub
 
     Private Sub Form4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
