@@ -10,7 +10,7 @@ Partial Public Class StartMenu
     ''' </summary>
     Public Sub DruckTag(ByVal skz As Boolean, ByVal gesendet As Boolean, ByVal druck As Boolean)
         Dim rsTag As New ADODB.Recordset
-        Dim titel() As String = {"Versand-Nr.", "Referenz", "Empfänger", "Ort", "Versandart", "Pakete", "Gewicht"}
+        Dim titel() As String = {"Sendungsnr.", "Referenz", "Empfänger", "Ort", "Versandart", "Pakete", "Gewicht"}
         Dim blz, zeile, anz, pak As Integer
         Dim gew As Double
         kopf_leer()
@@ -36,8 +36,8 @@ Partial Public Class StartMenu
                     TagZeile(blz, 0, titel, FontStyle.Bold)
                     zeile = 1
                 End If
-                TagZeile(blz, zeile, {Wert(rsTag, "MEXNr"), Strings.Left(Wert(rsTag, "Ref1"), 14), Strings.Left(Wert(rsTag, "EName"), 22),
-                    Strings.Left(Wert(rsTag, "ELKZ") & "-" & Wert(rsTag, "EPLZ") & " " & Wert(rsTag, "EOrt"), 20), Strings.Left(Wert(rsTag, "VArt"), 15),
+                TagZeile(blz, zeile, {Wert(rsTag, "MEXNr"), Strings.Left(Wert(rsTag, "Ref1"), 12), Strings.Left(Wert(rsTag, "EName"), 21),
+                    Strings.Left(Wert(rsTag, "ELKZ") & "-" & Wert(rsTag, "EPLZ") & " " & Wert(rsTag, "EOrt"), 19), Strings.Left(Wert(rsTag, "VArt"), 13),
                     Wert(rsTag, "Packstueck"), Wert(rsTag, "Gewicht", "0.00") & " kg"}, FontStyle.Regular)
                 anz += 1
                 pak += rsTag.Fields("Packstueck").Value
@@ -53,7 +53,7 @@ Partial Public Class StartMenu
     End Sub
 
     Private Sub TagZeile(ByVal blz As Integer, ByVal zeile As Integer, ByVal werte() As String, ByVal stil As FontStyle)
-        Dim spx() As Single = {20, 47, 73, 113, 147, 174, 186}
+        Dim spx() As Single = {20, 50, 75, 113, 147, 170, 184}
         For sp As Integer = 0 To werte.Length - 1
             Module1.pt(blz, sp, zeile) = werte(sp)
             Module1.psp(blz, sp, zeile) = spx(sp)
@@ -85,13 +85,13 @@ Partial Public Class StartMenu
         Dim nr As String = Wert(auft, "MEXNr")
         Dim kw() As String = {If(label, "", "Versandschein"), Wert(auft, "VArt"), "Datum: " & Wert(auft, "AuftDat", "dd.MM.yyyy"), nr, nr}
         ' Kopf: x, y (mm), Schriftgröße bzw. Höhe des Barcodes (mm)
-        Dim kl(,) As Double = If(label, New Double(,) {{0, 0, 0}, {5, 4, 12}, {62, 5, 8}, {8, 118, 20}, {8, 139, 12}},
+        Dim kl(,) As Double = If(label, New Double(,) {{0, 0, 0}, {5, 4, 12}, {5, 10, 8}, {8, 118, 20}, {8, 139, 12}},
             New Double(,) {{20, 13, 16}, {20, 22, 12}, {20, 30, 10}, {120, 12, 15}, {120, 29, 12}})
         ' Blöcke Absender, Empfänger, Abholadresse, Sendung, Optionen: x, y, Zeilenabstand (mm), Schriftgröße
-        Dim bl(,) As Double = If(label, {{5, 12, 3.5, 7}, {5, 38, 6, 12}, {55, 12, 3.5, 7}, {5, 88, 4.5, 8}, {55, 88, 3.5, 7}},
-            {{20, 45, 5, 10}, {110, 45, 6, 12}, {20, 95, 5, 10}, {20, 150, 6, 11}, {110, 150, 6, 11}})
+        Dim bl(,) As Double = If(label, {{5, 15, 3.2, 7}, {5, 42, 5.5, 12}, {55, 15, 3.2, 7}, {5, 90, 3.2, 7}, {57, 90, 2.8, 6}},
+            {{20, 45, 5, 10}, {110, 45, 6, 12}, {20, 95, 5, 10}, {20, 150, 5.5, 10}, {110, 150, 5.5, 10}})
         Dim block(4) As List(Of String)
-        block(0) = New List(Of String) From {"Absender (Kd.-Nr. " & Wert(auft, "ANr") & ")", Wert(auft, "AName"), Wert(auft, "AName2"), Wert(auft, "AAnspr"),
+        block(0) = New List(Of String) From {"Absender (Kundennr. " & Wert(auft, "ANr") & ")", Wert(auft, "AName"), Wert(auft, "AName2"), Wert(auft, "AAnspr"),
             Wert(auft, "AStrasse") & " " & Wert(auft, "AHnr"), Wert(auft, "ALKZ") & "-" & Wert(auft, "APLZ") & " " & Wert(auft, "AOrt"), "Tel. " & Wert(auft, "ATelefon")}
         block(1) = New List(Of String) From {"Empfänger", Wert(auft, "EName"), Wert(auft, "EName2"), Wert(auft, "EAnspr"), Wert(auft, "EStrasse") & " " & Wert(auft, "EHnr"),
             Wert(auft, "EAdr2"), Wert(auft, "ELKZ") & "-" & Wert(auft, "EPLZ") & " " & Wert(auft, "EOrt"), "Tel. " & Wert(auft, "ETelefon")}
@@ -102,10 +102,10 @@ Partial Public Class StartMenu
                 "Abholung am " & Wert(abhol, "AbDatum", "dd.MM.yyyy") & " " & Wert(abhol, "AbVon", "HH:mm") & " - " & Wert(abhol, "AbBis", "HH:mm")})
         End If
         block(3) = New List(Of String) From {"Sendung", "Gewicht: " & Wert(auft, "Gewicht", "0.00") & " kg", "Packstücke: " & Wert(auft, "Packstueck"),
-            "Inhalt: " & Wert(auft, "Inhalt"), "Referenz: " & Wert(auft, "Ref1") & " " & Wert(auft, "Ref2")}
-        If Wert(auft, "ETermin") <> "" Then block(3).Add("Zustellung: " & Wert(auft, "ETermin", "dd.MM.yyyy") & " " & Wert(auft, "EVon", "HH:mm") & " - " & Wert(auft, "EBis", "HH:mm"))
+            "Inhalt: " & Wert(auft, "Inhalt"), "Referenz: " & Wert(auft, "Ref1"), "Referenz 2: " & Wert(auft, "Ref2")}
+        If Wert(auft, "ETermin") <> "" Then block(3).Add("Termin: " & Wert(auft, "ETermin", "dd.MM.yyyy") & " " & Wert(auft, "EVon", "HH:mm") & " - " & Wert(auft, "EBis", "HH:mm"))
         block(4) = New List(Of String) From {"Optionen"}
-        If Wert(auft, "EBest") = "True" Then block(4).Add("Zustellbestätigung: " & Wert(auft, "PODArt") & " " & Wert(auft, "PODMeld"))
+        If Wert(auft, "EBest") = "True" Then block(4).AddRange({"Zustellbestätigung: " & Wert(auft, "PODArt"), "  " & Wert(auft, "PODMeld")})
         If Wert(auft, "EPerszu") = "True" Then block(4).Add("Persönliche Zustellung")
         If Wert(auft, "EZustell") <> "" Then block(4).Add("Zustelloption: " & Wert(auft, "EZustell"))
         If Wert(auft, "ENachn") = "True" Then block(4).Add("Nachnahme: " & Wert(auft, "ENachnWert", "0.00") & " EUR " & Wert(auft, "ENachnArt"))
@@ -124,6 +124,7 @@ Partial Public Class StartMenu
         Next
         Module1.kbc(0, 3) = True
         For sp As Integer = 0 To 4
+            block(sp).RemoveAll(Function(z) z.Trim() = "" Or z.Trim() = "Tel." Or z.Trim().EndsWith(":"))
             For zeile As Integer = 0 To block(sp).Count - 1
                 Module1.pt(0, sp, zeile) = block(sp)(zeile)
                 Module1.psp(0, sp, zeile) = bl(sp, 0)
