@@ -31,7 +31,8 @@ pgrep -f 'aiosmtpd' >/dev/null || nohup /usr/bin/python3 -m aiosmtpd -n -l 127.0
 # Printer: cups-pdf as "PDF"
 pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
 for i in $(seq 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
-lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+lpadmin -d PDF
 
 # Price service stand-in
 if ! pgrep -f Preisdienst.exe >/dev/null; then
