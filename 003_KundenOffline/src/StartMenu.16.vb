@@ -80,8 +80,8 @@ Partial Public Class StartMenu
         Dim assitab As New ADODB.Recordset
         Dim anzsatz, AnrInd As Integer
         Dim datnam As String
-        Dim indpos As Integer = My.Settings.ImpDateiAuto.LastIndexOf("\")
-        ' Keeps the folder part of ImpDateiAuto including the trailing backslash.
+        Dim indpos As Integer = My.Settings.ImpDateiAuto.LastIndexOfAny("\/")
+        ' Keeps the folder part of ImpDateiAuto including the trailing separator.
         Dim Pfad As String = My.Settings.ImpDateiAuto.Substring(0, indpos + 1)
         Dim kopfzeile() As String
         Dim Zeile As String
@@ -162,6 +162,7 @@ Partial Public Class StartMenu
                         AuftTab.CancelUpdate()
                         Exit Do
                     End If
+                    VersTab.MoveFirst()
                     VersTab.Find("Bez='" & satz(p).ToString.Trim() & "'")
                     If VersTab.EOF Then
                         MsgBox("Ausgewähltes Produkt nicht vorhanden <" & satz(p) & ">")
