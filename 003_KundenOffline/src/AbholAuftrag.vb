@@ -288,7 +288,7 @@ Public Class AbholAuftrag
         For i = im1 To orted2.Rows.Count - 1
             If orted2.Item(0, i).Value.ToString.Substring(0, EPLZ.Text.Length) = EPLZ.Text Then
                 orted2.FirstDisplayedScrollingRowIndex = i
-                orted2.FirstDisplayedCell.Selected = True
+                orted2.Rows(i).Selected = True
                 eort1 = orted2.Item(1, i).Value.ToString : eplz1 = orted2.Item(0, i).Value.ToString
                 'Wenn PLZ gleich, Orte abwärts durchsuchen - Ist nur in OrteD verfügbar, nicht für Suchliste!
                 'Suchfeld verzweigen, wenn Postleitzahl doppelt in Liste
@@ -322,14 +322,14 @@ Public Class AbholAuftrag
         If e.KeyValue = Keys.Down Then
             If orted.FirstDisplayedScrollingRowIndex < orted.Rows.Count - 1 Then
                 orted.FirstDisplayedScrollingRowIndex = orted.FirstDisplayedScrollingRowIndex + 1
-                orted.FirstDisplayedCell.Selected = True
+                orted.Rows(orted.FirstDisplayedScrollingRowIndex).Selected = True
                 eplz1 = orted.Item(0, orted.FirstDisplayedScrollingRowIndex).Value.ToString
                 eort1 = orted.Item(1, orted.FirstDisplayedScrollingRowIndex).Value.ToString
             End If
         ElseIf e.KeyValue = Keys.Up Then
             If orted.FirstDisplayedScrollingRowIndex > 0 Then
                 orted.FirstDisplayedScrollingRowIndex = orted.FirstDisplayedScrollingRowIndex - 1
-                orted.FirstDisplayedCell.Selected = True
+                orted.Rows(orted.FirstDisplayedScrollingRowIndex).Selected = True
                 eplz1 = orted.Item(0, orted.FirstDisplayedScrollingRowIndex).Value.ToString
                 eort1 = orted.Item(1, orted.FirstDisplayedScrollingRowIndex).Value.ToString
                 e.Handled = True
@@ -388,7 +388,7 @@ Public Class AbholAuftrag
             eortsuch = eortsuch.Replace("Ü", "U")
             If eort2.Substring(0, l) = eortsuch Then
                 orted.FirstDisplayedScrollingRowIndex = i
-                orted.FirstDisplayedCell.Selected = True
+                orted.Rows(i).Selected = True
                 eplz1 = orted.Item(0, i).Value.ToString : eort1 = orted.Item(1, i).Value.ToString
                 Exit For
             ElseIf eort2.Substring(0, l) > eortsuch Then

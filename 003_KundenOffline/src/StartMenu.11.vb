@@ -18,7 +18,7 @@ Partial Public Class StartMenu
         Dim DDT(7) As String
         ' The name is "Mex", the customer number, a six-digit date, "_", a six-digit time and
         ' ".pu". The dialog is never shown and only holds the name and folder.
-        Datei.FileName = "Mex" + Kunde + Format(Date.Today, "yyMMdd_") + Format(TimeOfDay, "hhmmss") + ".pu"
+        Datei.FileName = "Mex" + Kunde + Format(Date.Today, "yyMMdd_") + Format(TimeOfDay, "HHmmss") + ".pu"
         Datei.InitialDirectory = ExpPfad
         ' File number 1 is fixed, and Output mode overwrites an existing file of the same name.
         FileOpen(1, Datei.InitialDirectory + "/" + Datei.FileName, OpenMode.Output)

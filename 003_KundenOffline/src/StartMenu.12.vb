@@ -70,7 +70,7 @@ Partial Public Class StartMenu
 rrr:
                 AuftTab.MoveNext()
             Loop
-            CS2.FileName = "Mex" + Kunde + Format(Date.Today, "yyMMdd_") + Format(TimeOfDay, "hhmmss") + ".cs2"
+            CS2.FileName = "Mex" + Kunde + Format(Date.Today, "yyMMdd_") + Format(TimeOfDay, "HHmmss") + ".cs2"
             CS2.InitialDirectory = ExpPfad
             AuftTab.MoveFirst()
             Do Until AuftTab.EOF = True
