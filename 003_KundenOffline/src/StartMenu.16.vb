@@ -166,6 +166,7 @@ Partial Public Class StartMenu
                     VersTab.Find("Bez='" & satz(p).ToString.Trim() & "'")
                     If VersTab.EOF Then
                         MsgBox("Ausgewähltes Produkt nicht vorhanden <" & satz(p) & ">")
+                        AuftTab.CancelUpdate()
                     Else
                         AuftTab.Fields("EVon").Value = VersTab.Fields("Von").Value
                         AuftTab.Fields("EBis").Value = VersTab.Fields("Bis").Value

@@ -61,6 +61,30 @@ Public Class ImportTests
         Return Kunden_Offline.My.MySettings.Default
     End Function
 
+    ''' <summary>"Autom. Sendungsimport" on the files auftr*.csv in folder auto with the mapping of the
+    ''' file's columns, then "Stop Sendungsimport"; returns {timer running, entry enabled} in between.</summary>
+    Private Shared Function Automatisch() As Boolean()
+        Dim laeuft As Boolean() = Nothing
+        Tu(Sub()
+               With Einstellungen()
+                   .ImpDateiAuto = Daten & "auto/muster.csv"
+                   .ImpDateiMask = "auftr*.csv"
+                   .Separ = ";"c
+                   .ImpLoeschAuto = True
+                   .Quellname2Auto.Clear() : .Zielname2Auto.Clear()
+                   For Each q In {"Ref1", "VArt", "Name", "EStrasse", "EHnr", "ELKZ", "EPLZ", "EOrt", "Gewicht", "Packstueck"}
+                       .Quellname2Auto.Add(q) : .Zielname2Auto.Add(If(q = "Name", "EName", q))
+                   Next
+               End With
+               F.DruEin.VSDruck.Checked = False
+               F.StartMenu.AutoSendungsimport.PerformClick()
+               laeuft = {F.StartMenu.Timer1.Enabled, F.StartMenu.GroupBox1.Enabled}
+               F.StartMenu.StopSendungsimportToolStripMenuItem.PerformClick()
+               F.StartMenu.WindowState = FormWindowState.Normal
+           End Sub)
+        Return laeuft
+    End Function
+
     <Test>
     Public Sub J38_ManuellerImport()
         Dim pfad = Datei("manuell", "IMP-M.csv", "IMP-M")
@@ -107,26 +131,7 @@ Public Class ImportTests
     Public Sub J34_AutomatischerImport()
         Dim pfad = Datei("auto", "auftr1.csv", "IMP-A")
         Dim express = Frei("EXPRESS NATIONAL"), paket = Frei("Paket")
-        Tu(Sub()
-               With Einstellungen()
-                   .ImpDateiAuto = Daten & "auto/muster.csv"
-                   .ImpDateiMask = "auftr*.csv"
-                   .Separ = ";"c
-                   .ImpLoeschAuto = True
-                   .Quellname2Auto.Clear() : .Zielname2Auto.Clear()
-                   For Each q In {"Ref1", "VArt", "Name", "EStrasse", "EHnr", "ELKZ", "EPLZ", "EOrt", "Gewicht", "Packstueck"}
-                       .Quellname2Auto.Add(q) : .Zielname2Auto.Add(If(q = "Name", "EName", q))
-                   Next
-               End With
-               F.DruEin.VSDruck.Checked = False
-               F.StartMenu.AutoSendungsimport.PerformClick()
-           End Sub)
-        Dim ende = Hole(Function() {F.StartMenu.Timer1.Enabled, F.StartMenu.GroupBox1.Enabled})
-        Tu(Sub()
-               F.StartMenu.StopSendungsimportToolStripMenuItem.PerformClick()
-               F.StartMenu.WindowState = FormWindowState.Normal
-           End Sub)
-        Assert.AreEqual({True, False}, ende, "polling runs, entry locked")
+        Assert.AreEqual({True, False}, Automatisch(), "polling runs, entry locked")
         Dim t = Auftraege("IMP-A")
         Assert.AreEqual(2, t.Rows.Count)
         Assert.AreEqual({express, "Import Eins", "Marktplatz", 2.5, 1, "10000002", KundenNr}, t.Rows(0).ItemArray)
@@ -135,8 +140,19 @@ Public Class ImportTests
         Assert.AreEqual("Importfehler Sendung <" & gener & ">", LetzteMeldung())
         Assert.AreEqual({Naechste(express), paket}, {Frei("EXPRESS NATIONAL"), Frei("Paket")})
         Assert.IsFalse(File.Exists(pfad), "file deleted after import")
-        Dim log = Directory.GetFiles(Daten & "auto", "Mex*.log").SelectMany(Function(d) File.ReadAllLines(d)).ToList()
+        Dim log = Directory.GetFiles(Daten & "auto", "Mex*.log").SelectMany(Function(d) File.ReadAllLines(d)).Where(Function(z) z.StartsWith("IMP-A-")).ToList()
         Assert.AreEqual({"IMP-A-1;" & express, "IMP-A-2;" & gener}, log)
+        Assert.IsEmpty(Meldungen.Where(Function(m) m.StartsWith("Ausnahme")))
+    End Sub
+
+    <Test>
+    Public Sub J34_UnbekanntesProduktUebersprungen()
+        Dim pfad = Datei("auto", "auftr2.csv", "IMP-U")
+        File.WriteAllText(pfad, File.ReadAllText(pfad).Replace("EXPRESS NATIONAL;", "EXPRES;"))
+        Automatisch()
+        Assert.Contains("Ausgewähltes Produkt nicht vorhanden <EXPRES>", Meldungen)
+        Dim t = Auftraege("IMP-U")
+        Assert.AreEqual({"Import Zwei"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(1)), "the next row is imported")
         Assert.IsEmpty(Meldungen.Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 
