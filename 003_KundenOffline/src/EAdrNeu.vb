@@ -40,9 +40,10 @@ Public Class EAdrNeu
             ' the stored ID cannot change.
             If Empfaenger.empf_sch = False Then
                 .EAdressenBindingSource.AddNew()
-                ' This assumes AddNew places the new row last in the grid. Otherwise the fields
-                ' below would overwrite another address.
-                EADr_Ind = .EAdr_Anz.RowCount - 1
+                ' AddNew places the new row last in the list and makes it current, so EndEdit
+                ' below commits it. Otherwise the fields below would overwrite another address.
+                EADr_Ind = .EAdressenBindingSource.Count - 1
+                .EAdressenBindingSource.Position = EADr_Ind
                 .EAdr_Anz.Item(0, EADr_Ind).Value = ENummer.Text
             End If
 

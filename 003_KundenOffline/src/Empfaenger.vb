@@ -2,6 +2,12 @@ Public Class Empfaenger
     Public result As DialogResult
     Public empf_sch As Boolean
 
+    ' Mono shows a form as a disabled dialog if it was shown and hidden before (as the menu
+    ' "Empfänger neu" does); the dialog is enabled again when it appears.
+    Private Sub Empfaenger_Sichtbar(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.VisibleChanged
+        Enabled = True
+    End Sub
+
     Private Sub Empfaenger_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.ESWert.Text = ""
         Me.ESFeld.SelectedIndex = 0
@@ -154,7 +160,7 @@ Public Class Empfaenger
             Exit Sub
         End If
 
-        anzzeile = Me.EAdr_Anz.GetCellCount(DataGridViewElementStates.Selected)
+        anzzeile = Me.EAdr_Anz.SelectedCells.Count
         ' Upper bound anzzeile gives one slot more than cells. Only slots up to Eloeind_maxi are
         ' used.
         ReDim Eloe_Ind(0 To anzzeile)

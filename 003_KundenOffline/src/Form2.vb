@@ -1,10 +1,10 @@
 Public Class Form2
 
     ''' <summary>
-    ''' This runs on every GotFocus, not just once, so the table is refilled and filtered each time
-    ''' the dialog gets focus.
+    ''' This runs each time the dialog is shown or hidden, so the table is refilled and filtered each time
+    ''' the dialog opens.
     ''' </summary>
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         Dim ea As New db_auf_offTableAdapters.EAdressenTableAdapter
         Me.EAdressenTableAdapter.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + StartMenu.DBPfad + StartMenu.DBName + ";Persist Security Info=True;Jet OLEDB:Database Password=<DB_PASSWORD>"
         Me.EAdressenTableAdapter.Fill(Me.Db_auf_Auftrag2.EAdressen)
@@ -32,7 +32,7 @@ Public Class Form2
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
     Private Sub anzeige()
-        If Auflist.GetCellCount(DataGridViewElementStates.Selected) = 0 Then
+        If Auflist.SelectedCells.Count = 0 Then
             Exit Sub
         End If
         EADr_Ind = Auflist.CurrentCell.RowIndex

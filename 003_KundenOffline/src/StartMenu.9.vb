@@ -29,7 +29,7 @@ Partial Public Class StartMenu
         If ENr.Text.Length = 1 Then
             empf_sch2 = False
         End If
-        EAdTab.MoveFirst()
+        If Not (EAdTab.BOF And EAdTab.EOF) Then EAdTab.MoveFirst()
         Do Until EAdTab.EOF = True
             If Trim(EAdTab.Fields("Nr").Value).ToUpper = Trim(ENr.Text).ToUpper Then
                 InLeer2("Name1", EName)
@@ -96,7 +96,7 @@ Partial Public Class StartMenu
         If AbID.Text.Length = 1 Then
             abh_sch2 = False
         End If
-        EAdTab.MoveFirst()
+        If Not (EAdTab.BOF And EAdTab.EOF) Then EAdTab.MoveFirst()
         Do Until EAdTab.EOF = True
             If Trim(EAdTab.Fields("Nr").Value).ToUpper = Trim(AbID.Text).ToUpper Then
                 InLeer2("Name1", AbName)

@@ -8,7 +8,7 @@ Partial Public Class StartMenu
         EAdTab.Close()
         EAdTab.ActiveConnection = conDb
         EAdTab.Open("Select * from EAdressen")
-        EAdTab.MoveFirst()
+        If Not (EAdTab.BOF And EAdTab.EOF) Then EAdTab.MoveFirst()
         While Not EAdTab.EOF
             ' Address numbers compare trimmed and case-insensitive, so "a1 " and "A1" count as the
             ' same entry and nothing is inserted.
@@ -25,17 +25,20 @@ Partial Public Class StartMenu
         EAdTab.Close()
         EAdTab.ActiveConnection = conDb
         EAdTab.Open("Select * from EAdressen")
-        EAdTab.MoveFirst()
+        If Not (EAdTab.BOF And EAdTab.EOF) Then EAdTab.MoveFirst()
         While Not EAdTab.EOF
             ' The pickup ID is checked against the same recipient table EAdressen, so one number
             ' cannot be used as both a recipient and a pickup address.
             If Trim(EAdTab.Fields("Nr").Value).ToUpper = Trim(AbID.Text).ToUpper Then Exit Sub
             EAdTab.MoveNext()
         End While
+        ' Show and Hide load Empfaenger (as for the recipient menu), so its grid has rows.
+        Empfaenger.Show() : Empfaenger.Hide()
         Empfaenger.EAdressenBindingSource.AddNew()
-        ' The new row is taken to be the last grid row. Cells are written by column position 0 to
-        ' 10, so the column order of EAdr_Anz must match.
-        Dim i As Integer = Empfaenger.EAdr_Anz.RowCount - 1
+        ' The new row is the last one in the list and is made current, so EndEdit commits it.
+        ' Cells are written by column position 0 to 10, so the column order of EAdr_Anz must match.
+        Dim i As Integer = Empfaenger.EAdressenBindingSource.Count - 1
+        Empfaenger.EAdressenBindingSource.Position = i
         With Empfaenger
             .EAdr_Anz(0, i).Value = AbID.Text
             .EAdr_Anz(1, i).Value = AbName.Text
