@@ -90,7 +90,12 @@ Public Class ImportTests
         Dim pfad = Datei("manuell", "IMP-M.csv", "IMP-M")
         Dim express = Frei("EXPRESS NATIONAL"), paket = Frei("Paket")
         Antwort(Fuer(Of ImportAuft)(Sub(i)
+                                         i.ImpLoesch.Checked = True
                                          Zuordnen(i, pfad)
+                                         ' a fixed value by double-click on the target field
+                                         i.Ziel.Items.Cast(Of ListViewItem)().First(Function(x) x.Text = "inhalt").Selected = True
+                                         Antwort("Ersatzteile")
+                                         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(i.Ziel, {EventArgs.Empty})
                                          i.Weiter3.PerformClick()
                                          i.GenANR.Checked = True
                                          i.Import.PerformClick()
@@ -103,7 +108,9 @@ Public Class ImportTests
         StringAssert.StartsWith("Gener", CStr(t.Rows(1)(0)))
         Assert.AreEqual({"Import Zwei", 1.0, 2}, {t.Rows(1)(1), t.Rows(1)(3), t.Rows(1)(4)})
         Assert.AreEqual({Naechste(express), paket}, {Frei("EXPRESS NATIONAL"), Frei("Paket")}, "the faulty row gives its number back")
+        Assert.AreEqual({"Ersatzteile", "Ersatzteile"}, Abfrage("select inhalt from Auftrag where Ref1 like 'IMP-M-%'").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Assert.AreEqual(pfad, Hole(Function() Einstellungen().ImpDatei))
+        Assert.IsFalse(File.Exists(pfad), "file deleted after import")
         Assert.IsEmpty(Meldungen.Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 
