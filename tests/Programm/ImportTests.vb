@@ -62,28 +62,32 @@ Public Class ImportTests
     End Function
 
     ''' <summary>"Autom. Sendungsimport" on the files auftr*.csv in folder auto with the mapping of the
-    ''' file's columns, then "Stop Sendungsimport"; returns {timer running, entry enabled} in between.</summary>
-    Private Shared Function Automatisch() As Boolean()
-        Dim laeuft As Boolean() = Nothing
+    ''' file's columns, polling every second; returns {timer running, entry enabled}.</summary>
+    Private Shared Function AutoStart() As Boolean()
+        Return Hole(Function()
+                        With Einstellungen()
+                            .ImpDateiAuto = Daten & "auto/muster.csv"
+                            .ImpDateiMask = "auftr*.csv"
+                            .Separ = ";"c
+                            .ImpLoeschAuto = True
+                            .ImportTakt = 0
+                            .Quellname2Auto.Clear() : .Zielname2Auto.Clear()
+                            For Each q In {"Ref1", "VArt", "Name", "EStrasse", "EHnr", "ELKZ", "EPLZ", "EOrt", "Gewicht", "Packstueck"}
+                                .Quellname2Auto.Add(q) : .Zielname2Auto.Add(If(q = "Name", "EName", q))
+                            Next
+                        End With
+                        F.DruEin.VSDruck.Checked = False
+                        F.StartMenu.AutoSendungsimport.PerformClick()
+                        Return {F.StartMenu.Timer1.Enabled, F.StartMenu.GroupBox1.Enabled}
+                    End Function)
+    End Function
+
+    Private Shared Sub AutoStopp()
         Tu(Sub()
-               With Einstellungen()
-                   .ImpDateiAuto = Daten & "auto/muster.csv"
-                   .ImpDateiMask = "auftr*.csv"
-                   .Separ = ";"c
-                   .ImpLoeschAuto = True
-                   .Quellname2Auto.Clear() : .Zielname2Auto.Clear()
-                   For Each q In {"Ref1", "VArt", "Name", "EStrasse", "EHnr", "ELKZ", "EPLZ", "EOrt", "Gewicht", "Packstueck"}
-                       .Quellname2Auto.Add(q) : .Zielname2Auto.Add(If(q = "Name", "EName", q))
-                   Next
-               End With
-               F.DruEin.VSDruck.Checked = False
-               F.StartMenu.AutoSendungsimport.PerformClick()
-               laeuft = {F.StartMenu.Timer1.Enabled, F.StartMenu.GroupBox1.Enabled}
                F.StartMenu.StopSendungsimportToolStripMenuItem.PerformClick()
                F.StartMenu.WindowState = FormWindowState.Normal
            End Sub)
-        Return laeuft
-    End Function
+    End Sub
 
     <Test>
     Public Sub J38_ManuellerImport()
@@ -138,14 +142,23 @@ Public Class ImportTests
     Public Sub J34_AutomatischerImport()
         Dim pfad = Datei("auto", "auftr1.csv", "IMP-A")
         Dim express = Frei("EXPRESS NATIONAL"), paket = Frei("Paket")
-        Assert.AreEqual({True, False}, Automatisch(), "polling runs, entry locked")
+        Assert.AreEqual({True, False}, AutoStart(), "polling runs, entry locked")
+        ' a file put into the folder later is imported by the timer
+        Datei("auto", "auftr3.csv", "IMP-T")
+        Dim i = 0
+        Do Until Auftraege("IMP-T").Rows.Count = 2 OrElse i = 50
+            Threading.Thread.Sleep(200) : i += 1
+        Loop
+        AutoStopp()
+        Assert.AreEqual(2, Auftraege("IMP-T").Rows.Count, "imported by Timer1")
         Dim t = Auftraege("IMP-A")
         Assert.AreEqual(2, t.Rows.Count)
         Assert.AreEqual({express, "Import Eins", "Marktplatz", 2.5, 1, "10000002", KundenNr}, t.Rows(0).ItemArray)
         Dim gener = CStr(t.Rows(1)(0))
         StringAssert.StartsWith("Gener", gener)
-        Assert.AreEqual("Importfehler Sendung <" & gener & ">", LetzteMeldung())
-        Assert.AreEqual({Naechste(express), paket}, {Frei("EXPRESS NATIONAL"), Frei("Paket")})
+        Assert.Contains("Importfehler Sendung <" & gener & ">", Meldungen)
+        Assert.AreEqual({Naechste(express), Naechste(Naechste(express)), paket},
+                        {Auftraege("IMP-T").Rows(0)(0), Frei("EXPRESS NATIONAL"), Frei("Paket")})
         Assert.IsFalse(File.Exists(pfad), "file deleted after import")
         Dim log = Directory.GetFiles(Daten & "auto", "Mex*.log").SelectMany(Function(d) File.ReadAllLines(d)).Where(Function(z) z.StartsWith("IMP-A-")).ToList()
         Assert.AreEqual({"IMP-A-1;" & express, "IMP-A-2;" & gener}, log)
@@ -156,7 +169,8 @@ Public Class ImportTests
     Public Sub J34_UnbekanntesProduktUebersprungen()
         Dim pfad = Datei("auto", "auftr2.csv", "IMP-U")
         File.WriteAllText(pfad, File.ReadAllText(pfad).Replace("EXPRESS NATIONAL;", "EXPRES;"))
-        Automatisch()
+        AutoStart()
+        AutoStopp()
         Assert.Contains("Ausgewähltes Produkt nicht vorhanden <EXPRES>", Meldungen)
         Dim t = Auftraege("IMP-U")
         Assert.AreEqual({"Import Zwei"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(1)), "the next row is imported")
