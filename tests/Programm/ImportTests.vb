@@ -121,14 +121,16 @@ Public Class ImportTests
     <Test>
     Public Sub J37_ImportEinstellungen()
         Dim pfad = Datei("muster", "IMP-E.csv", "IMP-E")
+        Dim seiten As Object() = Nothing
         Antwort(Fuer(Of ImportAuft)(Sub(i)
-                                         Assert.AreEqual({3, "Beenden"}, {i.TabControl1.TabPages.Count, i.Weiter3.Text})
+                                         seiten = {i.TabControl1.TabPages.Count, i.Weiter3.Text}
                                          i.ImpLoesch.Checked = False
                                          i.ImpLoesch.Checked = True
                                          Zuordnen(i, pfad)
                                          i.Weiter3.PerformClick()
                                      End Sub))
         Tu(Sub() F.StartMenu.ImportEinstellungen.PerformClick())
+        Assert.AreEqual({3, "Beenden"}, seiten, "no import page")
         Tu(Sub() Einstellungen().Reload())
         Dim s = Hole(Function() Einstellungen())
         Assert.AreEqual({pfad, ";", "True"}, Hole(Function() {s.ImpDateiAuto, CStr(s.Separ), CStr(s.ImpLoeschAuto)}))
@@ -185,10 +187,10 @@ Public Class ImportTests
                 " values ('Gener08036', 'IMP-F-1', '4711', 'Muster Versand GmbH', 'Max Muster', 'D', '01187', 'Dresden'," &
                 " 'Import Fehler', '', '5', 'D', '04109', 'Leipzig', 3, 1, 'Paket', '10000001', @p0, @p1, @p2, 0, 0)",
                 Date.Today, #1899-12-30 08:00#, #1899-12-30 18:00#)
-        Dim zeilen As Integer
+        Dim liste As List(Of String) = Nothing
         Tu(Sub() F.DruEin.VSDruck.Checked = False)
         Antwort(Fuer(Of AuftragsBearbeitung)(Sub(a)
-                                                  zeilen = a.Auft_anz.Rows.Count
+                                                  liste = a.Auft_anz.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToList()
                                                   For Each r As DataGridViewRow In a.Auft_anz.Rows
                                                       r.Selected = CStr(r.Cells(1).Value) = "Gener08036"
                                                       If r.Selected Then a.Auft_anz.CurrentCell = r.Cells(1)
@@ -196,7 +198,8 @@ Public Class ImportTests
                                                   a.AnzBear.PerformClick()
                                               End Sub))
         Tu(Sub() F.StartMenu.Importfehler.PerformClick())
-        Assert.AreEqual(Abfrage("select MEXNr from Auftrag where MEXNr like 'Gener%' and AuftDat >= @p0", Date.Today).Rows.Count, zeilen, "only Gener orders listed")
+        Assert.Contains("Gener08036", liste)
+        Assert.IsTrue(liste.All(Function(n) n.StartsWith("Gener")), "only Gener orders listed")
         Assert.AreEqual({paket, "True", "Import Fehler"}, Hole(Function() {F.StartMenu.MEXNr.Text, CStr(F.StartMenu.aend_gen), F.StartMenu.EName.Text}))
         Tu(Sub()
                F.StartMenu.EAdr.Text = "Marktplatz"
