@@ -118,7 +118,15 @@ Public Module Umgebung
             ' Acting later, outside this tick, lets the next tick answer a dialog that the action opens
             f.BeginInvoke(Sub()
                               If TypeOf a Is Action(Of Form) Then
-                                  CType(a, Action(Of Form))(d)
+                                  ' Without a window manager nothing activates the dialog; Activated is raised as one would
+                                  GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {EventArgs.Empty})
+                                  Try
+                                      CType(a, Action(Of Form))(d)
+                                  Catch ex As Exception
+                                      ' A failing answer closes its dialog, so the test fails instead of waiting
+                                      Meldungen.Add("Ausnahme: " & ex.ToString())
+                                      d.Close()
+                                  End Try
                               ElseIf feld IsNot Nothing Then
                                   Dim knopf = d.Controls.OfType(Of Button)().FirstOrDefault(Function(b) a Is Nothing OrElse b.Text = CStr(a))
                                   If knopf Is Nothing Then knopf = d.Controls.OfType(Of Button)().First()
@@ -137,6 +145,20 @@ Public MustInherit Class ProgrammTest
     <OneTimeSetUp>
     Public Sub ProgrammStarten()
         Umgebung.Starten()
+    End Sub
+
+    Private bisher As Integer
+
+    <SetUp>
+    Public Sub MeldungenMerken()
+        bisher = Meldungen.Count
+    End Sub
+
+    ''' <summary>No test leaves an exception of the program's UI thread behind.</summary>
+    <TearDown>
+    Public Sub KeineAusnahmeHinterlassen()
+        Dim neu = Meldungen.Skip(bisher).Where(Function(m) m.StartsWith("Ausnahme: ")).ToList()
+        Assert.IsEmpty(neu, String.Join(vbLf, neu))
     End Sub
 
     ''' <summary>Rows of a query on the program's database file.</summary>
