@@ -319,7 +319,7 @@ Public Class AuftragsBearbeitung
                         .AbholTab.Open("Select * from Abholung where MEXNr='" & Replace(myMEXNr, "'", "''") & "'")
                         If Not .AbholTab.EOF Then .AbholTab.Delete(AffectEnum.adAffectCurrent)
                     End With
-                    Auft_anz.Rows.RemoveAt(i)
+                    AuftragBindingSource.RemoveAt(i)
                 End If
             Next
             AuftragBindingSource.EndEdit()
@@ -392,9 +392,9 @@ Public Class AuftragsBearbeitung
                 suchvon = such3.Text
                 suchbis = such3.Text & Umax.Substring(0, 20)
             Case 3
-                Bed1 = "AName"
-            Case 4
                 Bed1 = "EName"
+            Case 4
+                Bed1 = "AName"
         End Select
 
         ' The two flags together select which send states pass. With both boxes checked the test

@@ -377,7 +377,8 @@ loopende1:
     Public Function SaveMemory() As Integer
 
         ' Passing -1 for both sizes asks Windows to trim the process working set. This runs on
-        ' every timer tick.
+        ' every timer tick. Outside Windows the call is missing and nothing is trimmed.
+        On Error Resume Next
         Return SetProcessWorkingSetSize(Process.GetCurrentProcess.Handle, -1, -1)
     End Function
 

@@ -3,7 +3,10 @@ Public Class SystemEinstellungen
     Public result As DialogResult
 
     Private Sub SystemEinstellungen_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        ' Without the new-entry row while filling; under Mono that row would take the first loaded row.
+        Einstellungen.AllowUserToAddRows = False
         Me.VersArtTableAdapter.Fill(Me.Db_auf_Auftrag.VersArt)
+        Einstellungen.AllowUserToAddRows = True
 
     End Sub
 
