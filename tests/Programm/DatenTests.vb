@@ -214,9 +214,11 @@ Public Class DatenTests
                                                  Dim g = s.Einstellungen
                                                  Dim z = g.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells("SortFeld").Value) = "04")
                                                  If z IsNot Nothing Then
+                                                     g.Focus()
                                                      g.CurrentCell = z.Cells("NrbisDataGridViewTextBoxColumn")
-                                                     z.Cells("NrbisDataGridViewTextBoxColumn").Value = nrBis
-                                                     g.CurrentCell = g.Rows(If(z.Index = 0, 1, 0)).Cells(0)
+                                                     g.BeginEdit(True)
+                                                     g.EditingControl.Text = nrBis
+                                                     knopf(s).Focus()
                                                  End If
                                                  knopf(s).PerformClick()
                                              End Sub))
