@@ -95,6 +95,18 @@ Public Module Umgebung
         End SyncLock
     End Sub
 
+    ''' <summary>Closes the dialogs a failed test left open, innermost first, and drops its answers.</summary>
+    Public Sub DialogeSchliessen()
+        SyncLock Antworten
+            Antworten.Clear()
+        End SyncLock
+        Tu(Sub()
+               For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).Reverse().ToList()
+                   d.Close()
+               Next
+           End Sub)
+    End Sub
+
     ''' <summary>The last dialog text answered.</summary>
     Public Function LetzteMeldung() As String
         Return If(Meldungen.Count = 0, "", Meldungen(Meldungen.Count - 1))
@@ -157,6 +169,7 @@ Public MustInherit Class ProgrammTest
     ''' <summary>No test leaves an exception of the program's UI thread behind.</summary>
     <TearDown>
     Public Sub KeineAusnahmeHinterlassen()
+        DialogeSchliessen()
         Dim neu = Meldungen.Skip(bisher).Where(Function(m) m.StartsWith("Ausnahme: ")).ToList()
         Assert.IsEmpty(neu, String.Join(vbLf, neu))
     End Sub
