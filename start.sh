@@ -1,8 +1,8 @@
 #!/usr/bin/env bash
 # Starts the program on the X display :99 after the local services: on the first start it makes the
-# database (from the shipped schema) in ~/KundenOffline/ and writes the registry values the installer
-# would set, pointing at the local services. Mono keeps HKEY_LOCAL_MACHINE as XML files below
-# $MONO_REGISTRY_PATH (default /etc/mono/registry).
+# database (from the shipped schema) and puts the user manual in ~/KundenOffline/, and writes the
+# registry values the installer would set, pointing at the local services. Mono keeps
+# HKEY_LOCAL_MACHINE as XML files below $MONO_REGISTRY_PATH (default /etc/mono/registry).
 set -e
 cd "$(dirname "$0")"
 R=$PWD
@@ -11,6 +11,7 @@ command -v mono >/dev/null || DEBIAN_FRONTEND=noninteractive apt-get install -y 
 D=$HOME/KundenOffline/
 mkdir -p "${D}export"
 [ -f "${D}ELDEDEXAuft.mdb" ] || sqlite3 "${D}ELDEDEXAuft.mdb" < 003_KundenOffline/src/ELDEDEXAuft.sql
+[ -f "${D}kundofflv2_benutzerhandbuch.pdf" ] || cp 003_KundenOffline/src/kundofflv2_benutzerhandbuch.pdf "$D"
 K=${MONO_REGISTRY_PATH:-/etc/mono/registry}/LocalMachine/software/kundenoffline
 if [ ! -f "$K/values.xml" ]; then
   mkdir -p "$K"

@@ -275,7 +275,7 @@ Partial Public Class StartMenu
         Dim nc As New System.Diagnostics.Process
         Try
             nc.StartInfo.WindowStyle = ProcessWindowStyle.Maximized
-            nc.Start(DBPfad + "kundofflv2_benutzerhandbuch.pdf")
+            nc.Start("xdg-open", DBPfad + "kundofflv2_benutzerhandbuch.pdf")
         Catch ex As Exception
             MsgBox("Zum Anzeigen der Hilfe wird der Acrobat-Reader benötigt")
         End Try
@@ -284,7 +284,7 @@ Partial Public Class StartMenu
     Private Sub UpdateToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles _
         UpdateToolStripMenuItem.Click
         Dim ziel As String = "http://www.pelvario.de/Download/SetupClientUpdV3.msi"
-        System.Diagnostics.Process.Start(ziel)
+        System.Diagnostics.Process.Start("xdg-open", ziel)
         ' An empty status makes ProgEnde return right after saving settings when the form closes.
         Status.Text = ""
         Close()
@@ -399,7 +399,7 @@ Partial Public Class StartMenu
 
     Private Sub PreisvorschauToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles _
         PreisvorschauToolStripMenuItem.Click
-        Process.Start("www.pelvario.de/vkpreisueber.php?benutzer=" + Krypt2(Kunde))
+        Process.Start("xdg-open", "www.pelvario.de/vkpreisueber.php?benutzer=" + Krypt2(Kunde))
     End Sub
 
     Private Sub Preis_Click(sender As System.Object, e As System.EventArgs) Handles Preis.Click
