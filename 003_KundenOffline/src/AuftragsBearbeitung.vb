@@ -44,6 +44,9 @@ Public Class AuftragsBearbeitung
         ' on that row.
         If e.Button = System.Windows.Forms.MouseButtons.Right And e.RowIndex >= 0 Then
             AuftragBindingSource.Position = e.RowIndex
+            ' Mono never asks for the cell's menu; the grid shows the same menu as its own.
+            Auft_anz_Context(sender, New DataGridViewCellContextMenuStripNeededEventArgs(e.ColumnIndex, e.RowIndex))
+            Auft_anz.ContextMenuStrip = strip
         End If
     End Sub
 

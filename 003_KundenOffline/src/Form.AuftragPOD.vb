@@ -24,6 +24,9 @@ Public Class AuftragPOD
         ' A format of "######" turns zero into an empty label.
         ZaeSend.Text = Format(Auft_anz.Rows.Count, "######")
         such1.Focus()
+        ' Mono never asks for the cell's menu; the grid shows the same menu as its own.
+        Auft_anz_Context(Auft_anz, New DataGridViewCellContextMenuStripNeededEventArgs(0, 0))
+        Auft_anz.ContextMenuStrip = strip
 
     End Sub
 

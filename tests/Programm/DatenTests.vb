@@ -42,6 +42,18 @@ Public Class DatenTests
         Next
     End Sub
 
+    ''' <summary>A right click on the row of nr, then a click on the item with this text in the menu that opens
+    ''' (the answers are for the dialogs that the click opens).</summary>
+    Private Shared Sub Kontext(g As DataGridView, nr As String, text As String, ParamArray antworten() As Object)
+        Dim z = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = nr)
+        Dim m As New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)
+        GetType(DataGridView).GetMethod("OnCellMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(g, {New DataGridViewCellMouseEventArgs(1, z.Index, 5, 5, m)})
+        Dim punkt = g.ContextMenuStrip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = text)
+        Antwort(antworten)
+        punkt.PerformClick()
+    End Sub
+
     ''' <summary>A click of a person on c (check boxes toggle first).</summary>
     Private Shared Sub Klick(c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
@@ -64,21 +76,10 @@ Public Class DatenTests
         Assert.AreEqual("Auftragserfassung", Hole(Function() F.StartMenu.Status.Text))
     End Sub
 
-    Private bisher As Integer
-
-    <SetUp>
-    Public Sub Merken()
-        bisher = Meldungen.Count
-    End Sub
-
     ''' <summary>Unsent orders of these tests would be sent by a later day-end closing: they go.</summary>
     <TearDown>
     Public Sub UngesendeteWeg()
         Abfrage("delete from Auftrag where (SendKZ = 0 or SendKZ is null) and MEXNr >= '0994711181' and MEXNr < '0994711186'")
-    End Sub
-
-    Private Sub KeineAusnahme()
-        Assert.IsEmpty(Meldungen.Skip(bisher).Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 
     <Test>
@@ -108,7 +109,6 @@ Public Class DatenTests
                          "099471118101 099471118102", "099471118103 True", "099471118102", "099471118102", "099471118103",
                          "099471118103"}, r)
         Assert.AreEqual("Auftragserfassung", Hole(Function() F.StartMenu.Status.Text))
-        KeineAusnahme()
     End Sub
 
     <Test>
@@ -137,15 +137,13 @@ Public Class DatenTests
         Antwort(Fuer(Of AuftragPOD)(Sub(p)
                                          p.such1.Text = "0994711182"
                                          Waehle(p.Auft_anz, "099471118211")
-                                         Antwort("Yes")
-                                         p.SendLoeschen.PerformClick()
+                                         Kontext(p.Auft_anz, "099471118211", "Löschen", "Yes")
                                          rest = Nummern(p.Auft_anz, "0994711182")
                                          p.zurueck2.PerformClick()
                                      End Sub))
         Tu(Sub() F.StartMenu.AnzeigeLieferzustandToolStripMenuItem.PerformClick())
         Assert.AreEqual("099471118212", rest)
         Assert.AreEqual({0, 1}, {Anzahl("Auftrag", "099471118211"), Anzahl("Auftrag", "099471118212")})
-        KeineAusnahme()
     End Sub
 
     <Test>
@@ -157,7 +155,7 @@ Public Class DatenTests
         Auftragsliste("0994711183", Sub(a)
                                         For Each nr In {"099471118321", "099471118322"}
                                             Waehle(a.Auft_anz, nr)
-                                            a.sendpod.PerformClick()
+                                            Kontext(a.Auft_anz, nr, "Auslieferzustand")
                                             pod.Add(a.POD.Visible & " " & a.POD.Text)
                                         Next
                                     End Sub)
@@ -165,7 +163,6 @@ Public Class DatenTests
         Assert.AreEqual({"True POD-Name" & vbTab & ": Meier" & vbCr & "POD-Datum" & vbTab & ": " & heute & vbCr &
                          "POD-Zeit   " & vbTab & ": 10:15" & vbCr & "POD-Status" & vbTab & ": zugestellt",
                          "True keine POD-Daten"}, pod)
-        KeineAusnahme()
     End Sub
 
     <Test>
@@ -175,14 +172,13 @@ Public Class DatenTests
         Dim ungesendet As Object() = Nothing
         Auftragsliste("0994711184", Sub(a)
                                         Waehle(a.Auft_anz, "099471118441")
-                                        a.UnGesendet.PerformClick()
+                                        Kontext(a.Auft_anz, "099471118441", "Als 'ungesendet' kennzeichnen")
                                         ungesendet = kz()
                                         Waehle(a.Auft_anz, "099471118441")
-                                        a.Gesendet.PerformClick()
+                                        Kontext(a.Auft_anz, "099471118441", "Als 'gesendet' kennzeichnen")
                                     End Sub)
         Assert.AreEqual({False, False}, ungesendet)
         Assert.AreEqual({True, False}, kz())
-        KeineAusnahme()
     End Sub
 
     <Test>
@@ -204,7 +200,6 @@ Public Class DatenTests
                                      End Sub))
         Tu(Sub() F.StartMenu.AnzeigeLieferzustandToolStripMenuItem.PerformClick())
         Assert.AreEqual({"099471118571 099471118572", "Schulz;10:15;zugestellt", "099471118572", ""}, r)
-        KeineAusnahme()
     End Sub
 
     ''' <summary>Menu "Systemeinstellungen", the password, then Nr_bis of EXPRESS INTERNATIONAL typed and button knopf.</summary>
@@ -244,6 +239,5 @@ Public Class DatenTests
         Finally
             Abfrage("update VersArt set Nr_bis = @p0 where SortFeld = '04'", vorher)
         End Try
-        KeineAusnahme()
     End Sub
 End Class

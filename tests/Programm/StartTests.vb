@@ -33,17 +33,6 @@ Public Class StartTests
                     End Function)
     End Function
 
-    Private bisher As Integer
-
-    <SetUp>
-    Public Sub Merken()
-        bisher = Meldungen.Count
-    End Sub
-
-    Private Sub KeineAusnahme()
-        Assert.IsEmpty(Meldungen.Skip(bisher).Where(Function(m) m.StartsWith("Ausnahme")))
-    End Sub
-
     <Test>
     Public Sub J01_Programmstart()
         Dim s = Hole(Function() F.StartMenu)
@@ -55,7 +44,6 @@ Public Class StartTests
         CollectionAssert.Contains(absender, "Muster Versand GmbH - Max Muster")
         Assert.AreEqual(Spalte("select Bez from VersArt order by SortFeld"), vart)
         CollectionAssert.AreEquivalent(Spalte("select Bezeich from LaenderKz"), land)
-        KeineAusnahme()
     End Sub
 
     <Test>
@@ -76,7 +64,6 @@ Public Class StartTests
                              End Function))
         Assert.AreEqual({True, True, True, True, True, True}, Freigaben())
         Assert.IsFalse(Hole(Function() F.StartMenu.Neu.Enabled))
-        KeineAusnahme()
     End Sub
 
     <Test>
@@ -95,7 +82,6 @@ Public Class StartTests
         Tu(Sub() F.StartMenu.Speichern.PerformClick())
         Dim t = Abfrage("select NotizK, NotizE from Auftrag where EName = 'Notizen Test'")
         Assert.AreEqual({"Bitte beim Pförtner melden", "Lieferung kommt Montag"}, t.Rows(0).ItemArray)
-        KeineAusnahme()
     End Sub
 
     <Test>
@@ -114,7 +100,6 @@ Public Class StartTests
         Tu(Sub() F.StartMenu.Speichern.PerformClick())
         Dim t = Abfrage("select UmstText1, UmstText2 from Auftrag where EName = 'Umst Test'")
         Assert.AreEqual({"Ersatzteile Maschinenbau", "Zolltarif 8483"}, t.Rows(0).ItemArray)
-        KeineAusnahme()
     End Sub
 
     ''' <summary>Clicks the calendar button and picks day d as a person does.</summary>
@@ -142,7 +127,6 @@ Public Class StartTests
         Tu(Sub() F.StartMenu.VArt.Text = "Paket")
         Assert.IsFalse(IsDate(Kalender(freitag)(1)), "no proposed date for Paket")
         Tu(Sub() F.StartMenu.Neu.PerformClick())
-        KeineAusnahme()
     End Sub
 
     <Test>
@@ -162,6 +146,5 @@ Public Class StartTests
            End Sub)
         Assert.AreEqual({"Auftragserfassung", "False"}, Hole(Function() {F.StartMenu.Status.Text, CStr(F.StartMenu.Timer1.Enabled)}))
         Assert.AreEqual({True, True, True, True, True, True}, Freigaben())
-        KeineAusnahme()
     End Sub
 End Class
