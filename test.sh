@@ -5,8 +5,8 @@ cd "$(dirname "$0")"
 command -v mono >/dev/null || DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete >/dev/null
 ./services.sh
 dotnet build tests/Tests.vbproj -c Release -nologo -v q
-# the program's registry values and data of a test run stay in a folder of their own
-export MONO_REGISTRY_PATH=${MONO_REGISTRY_PATH:-$(mktemp -d)}
+# the program's registry values and settings of a test run stay in folders of their own
+export MONO_REGISTRY_PATH=${MONO_REGISTRY_PATH:-$(mktemp -d)} XDG_DATA_HOME=${XDG_DATA_HOME:-$(mktemp -d)}
 export LANG=de_DE.UTF-8 DISPLAY=${DISPLAY:-:99} MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
 runner=$(ls -d ~/.nuget/packages/nunit.consolerunner/*/tools | tail -1)
 set +e
