@@ -160,7 +160,7 @@ Public Class AuftragsBearbeitung
     Private Sub PodWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PodWeb.Click
         Dim strng As String
         strng = "http://www.pelvario.example/tracktrace.php?SendNr=" + Auft_anz.Item(1, Auft_anz.CurrentCell.RowIndex).Value
-        Process.Start(strng)
+        Process.Start("xdg-open", strng)
     End Sub
 
     Private Sub SendKz_Gesendet(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Gesendet.Click

@@ -134,7 +134,7 @@ Public Class AuftragPOD
     Private Sub PodWeb_Click(sender As Object, e As EventArgs) Handles PodWeb.Click
         ' Column 1 is MEXNr, so the current row's consignment number goes into the tracking query.
         Dim path As String = "http://www.pelvario.de/tracktrace.php?SendNr=" + Auft_anz.Item(1, Auft_anz.CurrentCell.RowIndex).Value
-        System.Diagnostics.Process.Start(path)
+        System.Diagnostics.Process.Start("xdg-open", path)
 
     End Sub
 
