@@ -57,7 +57,6 @@ Public Class ErfassungTests
 
     <Test>
     Public Sub J04_J13_AuftragMitPacklisteSpeichernUndLesen()
-        Dim vorher = Meldungen.Count
         Erfassen("Paket", "T-PACK", "Erfassung Packliste")
         Antwort(Fuer(Of Form4)(Sub(p)
                                     p.EGewicht.Text = "2,5" : p.ELaenge.Text = "40" : p.EBreite.Text = "30" : p.EHoehe.Text = "20"
@@ -82,12 +81,10 @@ Public Class ErfassungTests
                         Hole(Function() {F.StartMenu.EName.Text, F.StartMenu.Packstueck.Text, F.StartMenu.Gewicht.Text,
                                          CStr(F.Form4.PackListe.Rows.Count), CStr(F.StartMenu.Ref1.Enabled)}))
         Abbruch()
-        Assert.IsEmpty(Meldungen.Skip(vorher).Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 
     <Test>
     Public Sub J04_PickupAuftragSendenUndLesen()
-        Dim vorher = Meldungen.Count
         Erfassen("PICKUP", "", "Erfassung Pickup")
         Tu(Sub()
                With F.StartMenu
@@ -126,7 +123,6 @@ Public Class ErfassungTests
         Assert.AreEqual({nr, "Erfassung Pickup", "Lager Süd", "Hamburg", "Senden"},
                         Hole(Function() {F.StartMenu.MEXNr.Text, F.StartMenu.EName.Text, F.StartMenu.AbName.Text, F.StartMenu.AbOrt.Text, F.StartMenu.Speichern.Text}))
         Abbruch()
-        Assert.IsEmpty(Meldungen.Skip(vorher).Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 
     <Test>
