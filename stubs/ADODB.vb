@@ -132,6 +132,7 @@ Namespace ADODB
                 End Using
                 Return
             End If
+            _quelle = Source
             Dim m = Regex.Match(Source, "\sfrom\s+\[?(\w+)", RegexOptions.IgnoreCase)
             _tabelle = m.Groups(1).Value
             _fields = New Fields()
@@ -170,7 +171,10 @@ Namespace ADODB
             _geloescht = False
         End Sub
 
+        Private _quelle As String
         Public Sub MoveFirst()
+            ' A forward-only cursor runs its query again, as ADO does.
+            If CursorType = CursorTypeEnum.adOpenForwardOnly AndAlso _modus = 0 Then Close() : Open(_quelle)
             If _zeilen.Count = 0 Then KeinSatz()
             Gehe(0)
         End Sub
