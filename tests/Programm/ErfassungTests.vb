@@ -188,15 +188,12 @@ Public Class ErfassungTests
 
     <Test>
     Public Sub J11_GespeicherteAdresseUebernehmen()
-        ' orders with "Adr speichern" store their recipients under the numbers typed (the second
-        ' order's save reads the addresses again, so the look-up by number knows the first)
+        ' an order with "Adr speichern" stores its recipient under the number typed
         Erfassen("Paket", "T-ADR", "Hotel Elbblick")
         Tu(Sub()
                F.StartMenu.ETele.Text = "0341 55" : F.StartMenu.DeuEng.Checked = True
                F.StartMenu.Speichern.PerformClick()
            End Sub)
-        Erfassen("Paket", "T-ADR2", "Hotel Zwei")
-        Tu(Sub() F.StartMenu.Speichern.PerformClick())
         Abbruch()
         Antwort(Fuer(Of Form2)(Sub(f2)
                                     f2.SText.Text = "T-ADR"
