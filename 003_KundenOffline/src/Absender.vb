@@ -151,7 +151,7 @@ Public Class Absender
         Dim ip() As Integer
         If Me.AAdr_Anz.SelectedCells.Count = 0 Then Exit Sub
 
-        nr_Anzahl = Me.AAdr_Anz.GetCellCount(DataGridViewElementStates.Selected)
+        nr_Anzahl = Me.AAdr_Anz.SelectedCells.Count
         ReDim ip(nr_Anzahl)
         For ilx = 0 To nr_Anzahl - 1
             ip(ilx) = -1
