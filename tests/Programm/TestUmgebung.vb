@@ -104,6 +104,10 @@ Public Module Umgebung
                For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).Reverse().ToList()
                    d.Close()
                Next
+               ' SQLite handles of forms the test left behind are finalized now, while the UI thread waits:
+               ' Mono.Data.Sqlite's finalizers racing with the UI thread's own database work crash the runtime
+               GC.Collect()
+               GC.WaitForPendingFinalizers()
            End Sub)
     End Sub
 
