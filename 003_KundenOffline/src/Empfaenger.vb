@@ -2,10 +2,9 @@ Public Class Empfaenger
     Public result As DialogResult
     Public empf_sch As Boolean
 
-    ' Mono shows a form as a disabled dialog if it was shown and hidden before (as the menu
-    ' "Empfänger neu" does); the dialog is enabled again when it appears.
-    Private Sub Empfaenger_Sichtbar(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.VisibleChanged
-        Enabled = True
+    ' Mono's ShowDialog leaves a form disabled that was shown and hidden before
+    Private Sub Empfaenger_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Visible Then BeginInvoke(Sub() Enabled = True)
     End Sub
 
     Private Sub Empfaenger_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load

@@ -6,10 +6,6 @@ Imports Kunden_Offline
 Public Class DatenTests
     Inherits ProgrammTest
 
-    Private Shared Function Fuer(Of T As Form)(a As Action(Of T)) As Action(Of Form)
-        Return Sub(f) a(CType(f, T))
-    End Function
-
     Private Sub Auftrag(nr As String, ref As String, vart As String, empf As String, abs As String, tag As Date, gesendet As Boolean)
         Abfrage("insert into Auftrag (MEXNr, Ref1, ANr, AName, ALKZ, APLZ, AOrt, EName, EStrasse, EHnr, ELKZ, EPLZ, EOrt," &
                 " Gewicht, Packstueck, VArt, AuftDat, SendKZ, SendKZ2) values (@p0, @p1, '4711', @p4, 'D', '01187', 'Dresden'," &

@@ -6,10 +6,6 @@ Imports Kunden_Offline
 Public Class ErfassungTests
     Inherits ProgrammTest
 
-    Private Shared Function Fuer(Of T As Form)(a As Action(Of T)) As Action(Of Form)
-        Return Sub(f) a(CType(f, T))
-    End Function
-
     ''' <summary>The program's "Abbruch": an empty, editable entry form and browsing from the start.</summary>
     Private Sub Abbruch()
         Tu(Sub()

@@ -5,10 +5,6 @@ Imports Kunden_Offline
 Public Class FormularTests
     Inherits ProgrammTest
 
-    Private Shared Function Fuer(Of T As Form)(a As Action(Of T)) As Action(Of Form)
-        Return Sub(f) a(CType(f, T))
-    End Function
-
     <Test>
     Public Sub J32_AbsenderNeu()
         Antwort(Fuer(Of AAdrNeu)(Sub(a)

@@ -6,10 +6,6 @@ Imports Kunden_Offline
 Public Class ImportTests
     Inherits ProgrammTest
 
-    Private Shared Function Fuer(Of T As Form)(a As Action(Of T)) As Action(Of Form)
-        Return Sub(f) a(CType(f, T))
-    End Function
-
     ''' <summary>A ;-separated file with a header row in folder ordner; the second order (type Paket)
     ''' lacks the recipient's street.</summary>
     Private Shared Function Datei(ordner As String, name As String, ref As String) As String
@@ -115,7 +111,6 @@ Public Class ImportTests
         Assert.AreEqual({"Ersatzteile", "Ersatzteile"}, Abfrage("select inhalt from Auftrag where Ref1 like 'IMP-M-%'").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Assert.AreEqual(pfad, Hole(Function() Einstellungen().ImpDatei))
         Assert.IsFalse(File.Exists(pfad), "file deleted after import")
-        Assert.IsEmpty(Meldungen.Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 
     <Test>
@@ -137,7 +132,6 @@ Public Class ImportTests
         Dim paare = Hole(Function() Enumerable.Range(0, s.Quellname2Auto.Count).Select(Function(k) s.Quellname2Auto(k) & ">" & s.Zielname2Auto(k)).ToList())
         Assert.AreEqual({"Ref1>Ref1", "Name>EName", "EStrasse>EStrasse", "EHnr>EHnr", "ELKZ>ELKZ", "EPLZ>EPLZ", "EOrt>EOrt",
                          "Gewicht>Gewicht", "Packstueck>Packstueck", "VArt>VArt"}, paare)
-        Assert.IsEmpty(Meldungen.Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 
     <Test>
@@ -164,7 +158,6 @@ Public Class ImportTests
         Assert.IsFalse(File.Exists(pfad), "file deleted after import")
         Dim log = Directory.GetFiles(Daten & "auto", "Mex*.log").SelectMany(Function(d) File.ReadAllLines(d)).Where(Function(z) z.StartsWith("IMP-A-")).ToList()
         Assert.AreEqual({"IMP-A-1;" & express, "IMP-A-2;" & gener}, log)
-        Assert.IsEmpty(Meldungen.Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 
     <Test>
@@ -176,7 +169,6 @@ Public Class ImportTests
         Assert.Contains("Ausgewähltes Produkt nicht vorhanden <EXPRES>", Meldungen)
         Dim t = Auftraege("IMP-U")
         Assert.AreEqual({"Import Zwei"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(1)), "the next row is imported")
-        Assert.IsEmpty(Meldungen.Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 
     <Test>
@@ -211,6 +203,5 @@ Public Class ImportTests
         Assert.AreEqual(0, Abfrage("select MEXNr from Auftrag where MEXNr = 'Gener08036'").Rows.Count)
         Assert.AreEqual(Naechste(paket), Frei("Paket"))
         Tu(Sub() F.StartMenu.Neu.PerformClick())
-        Assert.IsEmpty(Meldungen.Where(Function(m) m.StartsWith("Ausnahme")))
     End Sub
 End Class

@@ -178,6 +178,11 @@ Public MustInherit Class ProgrammTest
         Assert.IsEmpty(neu, String.Join(vbLf, neu))
     End Sub
 
+    ''' <summary>An answer for the program's own dialog of type T.</summary>
+    Protected Shared Function Fuer(Of T As Form)(a As Action(Of T)) As Action(Of Form)
+        Return Sub(f) a(CType(f, T))
+    End Function
+
     ''' <summary>Rows of a query on the program's database file.</summary>
     Protected Function Abfrage(sql As String, ParamArray werte() As Object) As DataTable
         Using c As New SqliteConnection("Data Source=" & Daten & "ELDEDEXAuft.mdb")
