@@ -2,13 +2,17 @@
 # Installs (Debian packages) and starts the local services the jobs talk to, on 127.0.0.1 only:
 # sshd (SFTP, port 22), an FTP server (port 2121), an SMTP sink (port 2525, keeps each message
 # in /srv/kunden/mail), CUPS with the cups-pdf printer "PDF", the price-service stand-in (port 8089)
-# and an X display :99.
+# and an X display :99 with a window manager.
 # Running it twice is harmless.
 set -e
 cd "$(dirname "$0")"
-pkgs="locales openssh-server python3-pyftpdlib python3-aiosmtpd cups printer-driver-cups-pdf xvfb sqlite3 poppler-utils"
-missing=$(for p in $pkgs; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
-[ -z "$missing" ] || DEBIAN_FRONTEND=noninteractive apt-get install -y -q $missing >/dev/null
+pkgs="mono-complete locales openssh-server python3-pyftpdlib python3-aiosmtpd cups printer-driver-cups-pdf xvfb sqlite3 poppler-utils"
+missing=$(for p in $pkgs openbox; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
+if [ -n "$missing" ]; then
+    apt-get update -q >/dev/null
+    DEBIAN_FRONTEND=noninteractive apt-get install -y -q $pkgs >/dev/null
+    DEBIAN_FRONTEND=noninteractive apt-get install -y -q --no-install-recommends openbox >/dev/null
+fi
 
 # The program runs in German (de_DE.UTF-8); its text files are read in that locale's encoding
 locale -a 2>/dev/null | grep -qi '^de_DE.utf8' || { sed -i 's/^# *de_DE.UTF-8/de_DE.UTF-8/' /etc/locale.gen; locale-gen >/dev/null; }
@@ -40,6 +44,8 @@ if ! pgrep -f Preisdienst.exe >/dev/null; then
     nohup mono stubs/Preisdienst/bin/Release/net48/Preisdienst.exe 8089 >/var/log/kunden-preis.log 2>&1 &
 fi
 
-# Display
+# Display, and a window manager so that forms are activated
 pgrep -x Xvfb >/dev/null || nohup Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+for i in $(seq 20); do [ -e /tmp/.X11-unix/X99 ] && break; sleep 0.5; done
+pgrep -x openbox >/dev/null || DISPLAY=:99 nohup openbox >/dev/null 2>&1 &
 sleep 1

@@ -6,7 +6,6 @@
 set -e
 cd "$(dirname "$0")"
 R=$PWD
-command -v mono >/dev/null || DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete >/dev/null
 ./services.sh
 D=$HOME/KundenOffline/
 mkdir -p "${D}export"

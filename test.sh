@@ -2,7 +2,6 @@
 # Installs what the build and the tests need, starts the local services, builds and runs the tests.
 set -e
 cd "$(dirname "$0")"
-command -v mono >/dev/null || DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete >/dev/null
 ./services.sh
 dotnet build tests/Tests.vbproj -c Release -nologo -v q
 # the program's registry values and settings of a test run stay in folders of their own

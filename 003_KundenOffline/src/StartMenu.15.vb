@@ -399,7 +399,7 @@ Partial Public Class StartMenu
 
     Private Sub PreisvorschauToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles _
         PreisvorschauToolStripMenuItem.Click
-        Process.Start("xdg-open", "www.pelvario.de/vkpreisueber.php?benutzer=" + Krypt2(Kunde))
+        Process.Start("xdg-open", "http://www.pelvario.de/vkpreisueber.php?benutzer=" + Krypt2(Kunde))
     End Sub
 
     Private Sub Preis_Click(sender As System.Object, e As System.EventArgs) Handles Preis.Click

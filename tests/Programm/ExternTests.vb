@@ -93,7 +93,7 @@ Public Class ExternTests
     Public Sub J48_Preisrechner()
         Dim n = Zeilen()
         Tu(Sub() F.StartMenu.PreisvorschauToolStripMenuItem.PerformClick())
-        Assert.AreEqual("www.pelvario.de/vkpreisueber.php?benutzer=" & Module1.Krypt2(KundenNr), Geoeffnet(n, "vkpreisueber"))
+        Assert.AreEqual("http://www.pelvario.de/vkpreisueber.php?benutzer=" & Module1.Krypt2(KundenNr), Geoeffnet(n, "vkpreisueber"))
     End Sub
 
     <Test>
