@@ -117,15 +117,18 @@ Public Class ImportTests
     Public Sub J37_ImportEinstellungen()
         Dim pfad = Datei("muster", "IMP-E.csv", "IMP-E")
         Dim seiten As Object() = Nothing
+        ' as on a fresh start after a manual import that deleted its file: the box is ticked already
+        Tu(Sub()
+               F.ImportAuft.ImpLoesch.Checked = True
+               Einstellungen().ImpLoeschAuto = CBool(Einstellungen().Properties("ImpLoeschAuto").DefaultValue)
+           End Sub)
         Antwort(Fuer(Of ImportAuft)(Sub(i)
-                                         seiten = {i.TabControl1.TabPages.Count, i.Weiter3.Text}
-                                         i.ImpLoesch.Checked = False
-                                         i.ImpLoesch.Checked = True
+                                         seiten = {i.TabControl1.TabPages.Count, i.Weiter3.Text, i.ImpLoesch.Checked}
                                          Zuordnen(i, pfad)
                                          i.Weiter3.PerformClick()
                                      End Sub))
         Tu(Sub() F.StartMenu.ImportEinstellungen.PerformClick())
-        Assert.AreEqual({3, "Beenden"}, seiten, "no import page")
+        Assert.AreEqual({3, "Beenden", True}, seiten, "no import page, deleting shown ticked")
         Tu(Sub() Einstellungen().Reload())
         Dim s = Hole(Function() Einstellungen())
         Assert.AreEqual({pfad, ";", "True"}, Hole(Function() {s.ImpDateiAuto, CStr(s.Separ), CStr(s.ImpLoeschAuto)}))
