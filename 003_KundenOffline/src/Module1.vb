@@ -4,16 +4,16 @@ Imports System.Text
 
 Partial Module Module1
 
-    ' Zeile in Empfaenger.EAdr_Anz bzw. Absender.AAdr_Anz (-1 = keine)
+    ' Row in Empfaenger.EAdr_Anz or Absender.AAdr_Anz (-1 = none)
     Public EADr_Ind As Integer
     Public AAdr_ind As Integer
     Public docname As String
     Public rs As ADODB.Recordset
-    ' PLZ/Ort-Suche: Startzeilen in OrteD, vorgemerkter Treffer, 0 = nach PLZ / 1 = nach Ort sortiert
+    ' Postcode/town look-up: start rows in OrteD, the pending match, 0 = sorted by postcode / 1 = by town
     Public im1, im2 As Integer
     Public eplz1, eort1 As String
     Public sortfeld As Integer
-    ' True, solange PLZ/Ort aus einer gespeicherten Adresse bzw. einem geladenen Auftrag stammen
+    ' True while postcode and town come from a stored address or a loaded order
     Public plz_sch As Boolean
 
     Public Const TrackLink As String = "http://www.versand.example/tracktrace.php?SendNr="
@@ -21,15 +21,15 @@ Partial Module Module1
 #Region "Prüfungen"
 
     ''' <summary>
-    ''' Ein leeres Feld wird rot markiert und setzt leer; das erste leere Feld bekommt den Fokus.
-    ''' leer wird nie zurückgesetzt.
+    ''' An empty field is marked red and sets leer; the first empty field gets the focus.
+    ''' leer is never reset.
     ''' </summary>
     Public Sub TestLeer(ByVal feld As Control, ByRef leer As Boolean)
         If Trim(feld.Text) = "" Then Markieren(feld, leer)
     End Sub
 
     ''' <summary>
-    ''' Ein Maskenfeld gilt als leer, wenn außer Trennzeichen und Platzhaltern nichts eingegeben ist.
+    ''' A masked field counts as empty when nothing but separators and placeholders is entered.
     ''' </summary>
     Public Sub TestLeer(ByVal feld As MaskedTextBox, ByRef leer As Boolean)
         If Not feld.Text.Any(Function(c) Char.IsLetterOrDigit(c)) Then Markieren(feld, leer)
@@ -46,15 +46,15 @@ Partial Module Module1
     End Sub
 
     ''' <summary>
-    ''' Nicht numerische Werte (auch Null und leer) setzen fehl; 0 ist zulässig.
+    ''' Non-numeric values (Null and empty too) set fehl; 0 is allowed.
     ''' </summary>
     Public Sub testzahl(ByVal fld As ADODB.Field, ByRef fehl As Boolean)
         If Not IsNumeric(fld.Value) Then fehl = True
     End Sub
 
     ''' <summary>
-    ''' Ersetzt Zeichen, die die ;-getrennten Exportdateien zerlegen würden: ";" wird "," und
-    ''' Zeilenumbrüche werden Leerzeichen.
+    ''' Replaces characters that would split the ;-separated export files: ";" becomes "," and
+    ''' line breaks become spaces.
     ''' </summary>
     Public Sub ZKTausch(ByVal feld As TextBoxBase)
         Dim txt As String = feld.Text.Replace(";", ",").Replace(vbCrLf, " ").Replace(vbCr, " ").Replace(vbLf, " ")
@@ -62,8 +62,8 @@ Partial Module Module1
     End Sub
 
     ''' <summary>
-    ''' Schreibt den Betrag deutsch mit Komma und 2 Nachkommastellen zurück, z.B. "12.5" wird "12,50".
-    ''' Nicht lesbare oder leere Eingaben werden "0,00".
+    ''' Writes the amount back in German form with a decimal comma and 2 decimals, e.g. "12.5" becomes "12,50".
+    ''' Unreadable or empty input becomes "0,00".
     ''' </summary>
     Public Sub ZahlConv(ByVal feld As TextBox)
         Dim de As New CultureInfo("de-DE")
@@ -73,8 +73,8 @@ Partial Module Module1
     End Sub
 
     ''' <summary>
-    ''' Prüft PLZ und Ort für Deutschland gegen PLZ_Orte. 0 = in Ordnung, 1 = PLZ unbekannt,
-    ''' 2 = Ort passt nicht zur PLZ; im Fehlerfall wird gemeldet und das Feld markiert.
+    ''' Checks postcode and town for Germany against PLZ_Orte. 0 = valid, 1 = postcode unknown,
+    ''' 2 = town does not match the postcode; on an error it is reported and the field marked.
     ''' </summary>
     Public Function EPLZSuchen(ByVal land As ComboBox, ByVal plz As TextBox, ByVal ort As TextBox) As Integer
         Dim plzda As Boolean = False
@@ -104,14 +104,14 @@ Partial Module Module1
 #End Region
 
 #Region "PLZ/Ort-Suche"
-    ' Für OrteD (StartMenu) und OrteD2 (EAdrNeu): Spalte 0 = Land (unsichtbar), 1 = Plz,
-    ' 2 = Ortname. Gesucht wird nur in deutschen PLZ und nur, solange das Feld den Fokus hat.
+    ' For OrteD (StartMenu) and OrteD2 (EAdrNeu): column 0 = country (hidden), 1 = Plz,
+    ' 2 = Ortname. Only German postcodes are searched, and only while the field has the focus.
 
     Private Function Ohne_Umlaut(ByVal txt As String) As String
         Return txt.ToUpper.Replace("Ä", "A").Replace("Ö", "O").Replace("Ü", "U")
     End Function
 
-    ' Zeile i oben anzeigen, markieren und als Treffer vormerken
+    ' Scrolls row i to the top, selects it and keeps it as the pending match
     Private Sub Zeige(ByVal grid As DataGridView, ByVal i As Integer)
         grid.FirstDisplayedScrollingRowIndex = i
         grid.ClearSelection()
@@ -133,7 +133,7 @@ Partial Module Module1
             sortfeld = 0
         End If
         plz2 = Left(plz.Text, 2)
-        ' Startzeile aus su1/suind1 über die ersten zwei Ziffern
+        ' Start row from su1/suind1 by the first two digits
         If plz.Text.Length <= 2 Or im1 = 0 Then
             For i = 1 To StartMenu.su1.Length - 1
                 If StartMenu.su1(i) = plz2 Then im1 = StartMenu.suind1(i) : Exit For
@@ -143,7 +143,7 @@ Partial Module Module1
         For i = im1 To grid.Rows.Count - 1
             If Left(grid.Item(1, i).Value.ToString, plz.Text.Length) = plz.Text Then
                 Zeige(grid, i)
-                ' Eine vollständige PLZ mit nur einem Ort wird gleich übernommen.
+                ' A complete postcode with only one town is taken at once.
                 If plz.Text.Length = 5 AndAlso (i = grid.Rows.Count - 1 OrElse grid.Item(1, i + 1).Value.ToString <> plz.Text) Then
                     grid.Visible = False
                     ort.Text = grid.Item(2, i).Value.ToString
@@ -158,7 +158,7 @@ Partial Module Module1
 
     Public Sub Eplz_Lost(ByVal plz As TextBox, ByVal ort As TextBox, ByVal grid As DataGridView)
         plz.BackColor = Color.White
-        ' Hat die Liste den Fokus, wählt der Benutzer dort aus.
+        ' If the list has the focus, the user picks there.
         If grid.Focused Then eort1 = "" : eplz1 = "" : Exit Sub
         grid.Visible = False
         If eplz1 <> "" Then plz.Text = eplz1
@@ -167,8 +167,8 @@ Partial Module Module1
     End Sub
 
     ''' <summary>
-    ''' Auf/Ab blättert in der offenen Liste, Enter geht zum nächsten Feld (beim Verlassen gilt
-    ''' der vorgemerkte Treffer).
+    ''' Up/Down move through the open list, Enter goes to the next field (leaving the field takes
+    ''' the pending match).
     ''' </summary>
     Public Sub eplzeortkey(ByVal e As KeyEventArgs, ByVal grid As DataGridView, ByVal naechst As Control)
         Dim i As Integer
@@ -194,13 +194,13 @@ Partial Module Module1
             grid.Visible = False
             Exit Sub
         End If
-        ' suind2 zählt die Zeilen in Ortsreihenfolge.
+        ' suind2 counts the rows in town order.
         If sortfeld = 0 Then
             grid.Sort(grid.Columns(2), ListSortDirection.Ascending)
             sortfeld = 1
         End If
         ortsuch = Ohne_Umlaut(ort.Text)
-        ' Startzeile aus su2/suind2 über die ersten ein oder zwei Buchstaben
+        ' Start row from su2/suind2 by the first one or two letters
         l = Math.Min(ortsuch.Length, 2)
         i = 1
         Do While i < StartMenu.su2.Length AndAlso StartMenu.su2(i) IsNot Nothing AndAlso StartMenu.su2(i) <> "  "
@@ -237,23 +237,20 @@ Partial Module Module1
 #Region "Verschlüsselung"
 
     ''' <summary>
-    ''' Verknüpft den Text byteweise (UTF-8) per XOR mit dem Schlüssel; Ergebnis Base64.
+    ''' XORs the text byte by byte (UTF-8) with the key; the result is Base64.
     ''' </summary>
     Public Function Krypt(ByVal text As String, ByVal schluessel As String) As String
         Return Convert.ToBase64String(XorSchl(Encoding.UTF8.GetBytes(If(text, "")), schluessel))
     End Function
 
     ''' <summary>
-    ''' Umkehrung von Krypt; ein leerer oder fehlender Wert ergibt "".
+    ''' Reverse of Krypt; an empty or missing value gives "".
     ''' </summary>
     Public Function EnKrypt(ByVal text As String, ByVal schluessel As String) As String
         If String.IsNullOrEmpty(text) Then Return ""
         Return Encoding.UTF8.GetString(XorSchl(Convert.FromBase64String(text), schluessel))
     End Function
 
-    ''' <summary>
-    ''' Kundennummer verschlüsselt und für die URL codiert.
-    ''' </summary>
     Public Function Krypt2(ByVal kunde As String) As String
         Return Uri.EscapeDataString(Krypt(kunde, "<encryption-key>"))
     End Function
@@ -287,7 +284,7 @@ Partial Module Module1
     End Function
 
     ''' <summary>
-    ''' Der Port wird hier in eine Zahl umgewandelt; ein nicht numerischer Port wirft.
+    ''' The port is converted to a number here; a non-numeric port throws.
     ''' </summary>
     Public Function SmtpVerb(ByVal server As String, ByVal port As String, ByVal ssl As Boolean, ByVal user As String, ByVal pw As String) As System.Net.Mail.SmtpClient
         Dim smtp As New System.Net.Mail.SmtpClient(server, port)
@@ -298,8 +295,8 @@ Partial Module Module1
     End Function
 
     ''' <summary>
-    ''' Schickt dem Empfänger (Feld EMail) des aktuellen Auftrags den Link zur
-    ''' Sendungsverfolgung. Der Satzzeiger bleibt stehen; Fehler werden gemeldet, nicht geworfen.
+    ''' Sends the recipient (field EMail) of the current order the tracking link.
+    ''' The record pointer stays where it is; errors are reported, not thrown.
     ''' </summary>
     Public Sub EMailTrack(ByVal AuftTab As ADODB.Recordset)
         Dim Mail As System.Net.Mail.MailMessage

@@ -2,8 +2,8 @@ Partial Public Class StartMenu
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Lädt die Packstücke der Sendung nr als Text in die Packliste (Form4), wie Form4 sie
-    ''' selbst füllt; ohne Packstücke bleibt die Liste leer.
+    ''' Loads the packages of shipment nr as text into the package list (Form4), as Form4 fills it
+    ''' itself; without packages the list stays empty.
     ''' </summary>
     Private Sub LadenPack(ByVal nr As String)
         Dim z As Integer

@@ -4,9 +4,9 @@ Imports Lesnikowski.Barcode
 Partial Public Class StartMenu
 
     ''' <summary>
-    ''' Tagesabschlussprotokoll der Aufträge von heute auf print2 (expl2 Exemplare), bei druck = False als
-    ''' Vorschau. gesendet: die eben übertragenen Aufträge, sonst bei skz die noch nicht gesendeten, ohne
-    ''' skz (Ersatzdruck) die gesendeten.
+    ''' Day-end list of today's orders on print2 (expl2 copies), as a preview when druck is False.
+    ''' gesendet: the orders just transferred; otherwise with skz the unsent ones, without skz
+    ''' (replacement print) the sent ones.
     ''' </summary>
     Public Sub DruckTag(ByVal skz As Boolean, ByVal gesendet As Boolean, ByVal druck As Boolean)
         Dim rsTag As New ADODB.Recordset
@@ -28,7 +28,7 @@ Partial Public Class StartMenu
         zeile = 1
         Do Until rsTag.EOF
             If rsTag.Fields("AuftDat").Value = Today And Not Wert(rsTag, "MEXNr").StartsWith("Gener") Then
-                ' 49 Aufträge je Seite, höchstens 11 Seiten
+                ' 49 orders a page, 11 pages at most
                 If zeile = 50 Then
                     If blz = 10 Then Exit Do
                     blz += 1
@@ -63,31 +63,31 @@ Partial Public Class StartMenu
     End Sub
 
     ''' <summary>
-    ''' Versandschein des aktuellen Auftrags in AuftTab (bei abh mit der Abholadresse aus AbholTab),
-    ''' bei dkz als Vorschau, sonst auf print1 mit expl1 Exemplaren.
+    ''' Shipping form of the current order in AuftTab (with abh the pickup address from AbholTab),
+    ''' as a preview with dkz, else on print1 with expl1 copies.
     ''' </summary>
     Public Sub Dru_Vers(ByVal dkz As Boolean, ByVal abh As Boolean)
         Dru_Versschein(AuftTab, If(abh, AbholTab, Nothing), dkz, False, print1, expl1)
     End Sub
 
     ''' <summary>
-    ''' Wie Dru_Vers, als Label 4x6 Zoll auf print3.
+    ''' As Dru_Vers, as a 4x6 inch label on print3.
     ''' </summary>
     Public Sub Dru_Vers_Label(ByVal dkz As Boolean, ByVal abh As Boolean)
         Dru_Versschein(AuftTab, If(abh, AbholTab, Nothing), dkz, True, print3, expl1)
     End Sub
 
     ''' <summary>
-    ''' Versandschein (A4) oder Label (4x6 Zoll) des aktuellen Satzes von auft, mit der Abholadresse aus
-    ''' abhol, wenn nicht Nothing. Auch für den noch nicht gespeicherten Satz aus ImportAuft.
+    ''' Shipping form (A4) or label (4x6 inch) of the current row of auft, with the pickup address from
+    ''' abhol unless Nothing. Also for ImportAuft's row that is not saved yet.
     ''' </summary>
     Public Sub Dru_Versschein(ByVal auft As ADODB.Recordset, ByVal abhol As ADODB.Recordset, ByVal dkz As Boolean, ByVal label As Boolean, ByVal drucker As String, ByVal expl As Integer)
         Dim nr As String = Wert(auft, "MEXNr")
         Dim kw() As String = {If(label, "", "Versandschein"), Wert(auft, "VArt"), "Datum: " & Wert(auft, "AuftDat", "dd.MM.yyyy"), nr, nr}
-        ' Kopf: x, y (mm), Schriftgröße bzw. Höhe des Barcodes (mm)
+        ' Header: x, y (mm), font size or barcode height (mm)
         Dim kl(,) As Double = If(label, New Double(,) {{0, 0, 0}, {5, 4, 12}, {5, 10, 8}, {8, 118, 20}, {8, 139, 12}},
             New Double(,) {{20, 13, 16}, {20, 22, 12}, {20, 30, 10}, {120, 12, 15}, {120, 29, 12}})
-        ' Blöcke Absender, Empfänger, Abholadresse, Sendung, Optionen: x, y, Zeilenabstand (mm), Schriftgröße
+        ' Blocks sender, recipient, pickup address, shipment, options: x, y, line spacing (mm), font size
         Dim bl(,) As Double = If(label, {{5, 15, 3.2, 7}, {5, 42, 5.5, 12}, {55, 15, 3.2, 7}, {5, 90, 3.2, 7}, {57, 90, 2.8, 6}},
             {{20, 45, 5, 10}, {110, 45, 6, 12}, {20, 95, 5, 10}, {20, 150, 5.5, 10}, {110, 150, 5.5, 10}})
         Dim block(4) As List(Of String)
@@ -139,7 +139,7 @@ Partial Public Class StartMenu
     End Sub
 
     ''' <summary>
-    ''' Feldinhalt als Text; DBNull ergibt "". fmt formatiert Zahlen und Datum/Uhrzeit.
+    ''' Field value as text; DBNull gives "". fmt formats numbers and dates/times.
     ''' </summary>
     Private Function Wert(ByVal rs As ADODB.Recordset, ByVal name As String, Optional ByVal fmt As String = "") As String
         Dim v As Object = rs.Fields(name).Value
@@ -149,8 +149,8 @@ Partial Public Class StartMenu
     End Function
 
     ''' <summary>
-    ''' Füllt die Druckerlisten der Druckeinstellungen mit den installierten Druckern und wählt
-    ''' print1, print2 und print3 aus.
+    ''' Fills the printer lists of the print settings with the installed printers and selects
+    ''' print1, print2 and print3.
     ''' </summary>
     Public Sub DruckerAusw()
         For Each dr As String In PrinterSettings.InstalledPrinters
