@@ -2,9 +2,9 @@ Imports System.Drawing.Printing
 
 Partial Module Module1
     ''' <summary>
-    ''' Druckfelder: k = Seitenkopf (Seite, Feld), p = Seiteninhalt (Seite, Spalte, Zeile). Text, x und y in
-    ''' mm ab der linken oberen Papierecke, Schriftgröße in Punkt (beim Barcode dessen Höhe in mm), Stil,
-    ''' Barcode ja/nein.
+    ''' Print fields: k = page header (page, field), p = page body (page, column, line). Text, x and y in
+    ''' mm from the paper's top left corner, font size in points (for a barcode its height in mm), style,
+    ''' barcode or not.
     ''' </summary>
     Public kt(10, 14) As String
     Public ksp(10, 14), kz(10, 14), kfont(10, 14) As Single
@@ -17,13 +17,13 @@ Partial Module Module1
     Private dr_seite, dr_seiten As Integer
 
     ''' <summary>
-    ''' Druckt die Seiten 0 bis seiten - 1 der Druckfelder unter dem Namen docname auf drucker mit expl
-    ''' Exemplaren oder zeigt sie in der Vorschau. label wählt das Papier 4x6 Zoll.
+    ''' Prints pages 0 to seiten - 1 of the print fields as docname on drucker (the default printer if
+    ''' empty) with expl copies, or shows them in the preview. label selects 4x6 inch paper.
     ''' </summary>
     Public Sub Drucken(ByVal seiten As Integer, ByVal drucker As String, ByVal expl As Integer, ByVal vorschau As Boolean, ByVal label As Boolean)
         Dim pd As New PrintDocument
         pd.DocumentName = docname
-        pd.PrinterSettings.PrinterName = drucker
+        If drucker <> "" Then pd.PrinterSettings.PrinterName = drucker
         pd.PrinterSettings.Copies = expl
         If label Then pd.DefaultPageSettings.PaperSize = New PaperSize("4x6", 400, 600)
         dr_seiten = seiten
@@ -40,7 +40,7 @@ Partial Module Module1
 
     Private Sub Seite_Drucken(ByVal sender As Object, ByVal e As PrintPageEventArgs)
         Dim mm As Single = 1 / 0.254F
-        ' Seiteneinheit 1/100 Zoll; Mono setzt Text auf dem Drucker (nicht in der Vorschau) in Punkt.
+        ' Page unit 1/100 inch; Mono places text on the printer (not in the preview) in points.
         If Type.GetType("Mono.Runtime") IsNot Nothing And Not CType(sender, PrintDocument).PrintController.IsPreview Then mm = 72 / 25.4F
         For feld As Integer = 0 To 14
             Feld_Drucken(e.Graphics, kt(dr_seite, feld), ksp(dr_seite, feld), kz(dr_seite, feld), kfont(dr_seite, feld), kstyle(dr_seite, feld), kbc(dr_seite, feld), mm)
@@ -57,13 +57,15 @@ Partial Module Module1
     Private Sub Feld_Drucken(ByVal g As Graphics, ByVal text As String, ByVal x As Single, ByVal y As Single, ByVal groesse As Single, ByVal stil As FontStyle, ByVal bc As Boolean, ByVal mm As Single)
         If text = "" Then Exit Sub
         If bc Then
-            ' Modulbreite 0,35 mm
+            ' module width 0.35 mm
             StartMenu.barcode.Number = text
             Using bild As Bitmap = StartMenu.barcode.Render()
                 g.InterpolationMode = Drawing2D.InterpolationMode.NearestNeighbor
                 g.DrawImage(bild, New RectangleF(x / 0.254F, y / 0.254F, bild.Width * 0.35F / 0.254F, groesse / 0.254F))
             End Using
         Else
+            ' Mono's printer surface also takes a font's points for pixels at 96 dpi
+            If mm = 72 / 25.4F Then groesse = groesse * 72 / 96
             Using schrift As New Font("Arial", groesse, stil)
                 g.DrawString(text, schrift, Brushes.Black, x * mm, y * mm)
             End Using

@@ -18,13 +18,13 @@ Public Class DruckTests
         Abfrage("delete from Auftrag where MEXNr like '0994711109%'")
     End Sub
 
-    ''' <summary>Text and page information of the first PDF written since seit that holds nr.</summary>
+    ''' <summary>Text, page information and word boxes of the first PDF written since seit that holds nr.</summary>
     Private Function Pdf(seit As Date, nr As String) As String
         Dim ordner = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         For i = 1 To 60
             For Each d In If(Directory.Exists(ordner), Directory.GetFiles(ordner, "*.pdf"), {})
                 If File.GetLastWriteTime(d) < seit Then Continue For
-                Dim text = Ausgabe("pdftotext", """" & d & """ -") & Ausgabe("pdfinfo", """" & d & """")
+                Dim text = Ausgabe("pdftotext", """" & d & """ -") & Ausgabe("pdfinfo", """" & d & """") & Ausgabe("pdftotext", "-bbox """ & d & """ -")
                 If text.Contains(nr) Then Return text
             Next
             Threading.Thread.Sleep(500)
@@ -94,6 +94,10 @@ Public Class DruckTests
         Dim text = Pdf(seit, "099471110912")
         StringAssert.Contains("(Ersatzdruck)", text)
         StringAssert.DoesNotContain("099471110911", text)
+        ' the 9 pt column titles are 9 pt high on paper, so the columns don't run into each other
+        Dim m = System.Text.RegularExpressions.Regex.Match(text, "yMin=""([\d.]+)"" xMax=""[\d.]+"" yMax=""([\d.]+)"">Sendungsnr\.<")
+        Dim hoehe = Double.Parse(m.Groups(2).Value, Globalization.CultureInfo.InvariantCulture) - Double.Parse(m.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)
+        Assert.That(hoehe, [Is].InRange(8.0, 9.5))
     End Sub
 
     <Test>

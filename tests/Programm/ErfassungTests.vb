@@ -84,7 +84,8 @@ Public Class ErfassungTests
         Erfassen("PICKUP", "", "Erfassung Pickup")
         Tu(Sub()
                With F.StartMenu
-                   .print1 = "PDF" : .expl1 = 1
+                   ' no printer chosen yet: the shipping form goes to the default printer
+                   .print1 = "" : .expl1 = 1
                    Assert.AreEqual({"Senden", "2"}, {.Speichern.Text, CStr(.TabControl1.TabPages.Count)})
                    .AbID.Text = "T-ABH" : .AbName.Text = "Lager Süd" : .AbAnspr.Text = "Eva Süd" : .AbAdr.Text = "Hafenstraße" : .AbHNr.Text = "5"
                    .AbPLZ.Text = "20095" : .AbOrt.Text = "Hamburg" : .AbTele.Text = "040 123"
