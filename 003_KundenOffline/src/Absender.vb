@@ -131,6 +131,8 @@ Public Class Absender
         ' so every value starting with the typed text matches. Empty text spans '' to ten z's.
         Me.AAdressenBindingSource.Filter = sfeld & ">='" & wert & "' and " & sfeld & "<='" & ltext & "'"
         Me.AAdressenBindingSource.Sort = (sfeld & " ASC")
+        ' Mono's grid doesn't take the list's sort for its SortedColumn, which CellContentClick reads
+        Me.AAdr_Anz.Sort(Me.AAdr_Anz.Columns(sfeld), System.ComponentModel.ListSortDirection.Ascending)
 
         ' The new filter can shrink the row count, so a remembered row past the end falls back to
         ' the first row.
@@ -201,6 +203,7 @@ Public Class Absender
 
         Abs_sch = True
         AAdr_ind = Me.AAdr_Anz.SelectedCells.Item(0).RowIndex
+        Dim id As Object = Me.AAdr_Anz.Item("ID", AAdr_ind).Value
         Dim i As Integer
         AAdrNeu.ANummer.Text = Me.AAdr_Anz.Item("KdNr", AAdr_ind).Value
 
@@ -273,6 +276,8 @@ Public Class Absender
             AAdrNeu.AEmail.Text = Me.AAdr_Anz.Item("Email", AAdr_ind).Value
         End If
         Asuchfeld()
+        ' Asuchfeld may sort the list anew: the row being changed is found again by its ID
+        AAdr_ind = Me.AAdressenBindingSource.Find("ID", id)
 
         AAdrNeu.SetDesktopLocation(Me.Location.X + 230, Me.Location.Y + 170)
         Me.ASWert.Focus()
@@ -291,7 +296,10 @@ Public Class Absender
     Private Sub Azurueck_Click(sender As Object, e As EventArgs) Handles AZurueck.Click
         Me.ASWert.Focus()
         Me.AAdressenTableAdapter.Fill(Me.Db_auf_off.AAdressen)
+        ' the whole list, and the main form's senders in its order
+        Me.ASWert.Text = ""
         AAdr_Anz.Sort(AAdr_Anz.Columns("ID"), System.ComponentModel.ListSortDirection.Ascending)
+        KorrAbs()
         StartMenu.Absend.SelectedIndex = 0
         StartMenu.ANr.Text = ""
         StartMenu.AOrt.Text = ""
@@ -335,7 +343,10 @@ Eintragen:
         Try
             ' SortedColumn is Nothing until a column has been sorted; the resulting exception
             ' falls back to searching by Name.
+            Dim feld As Integer = Me.ASFeld.SelectedIndex
             Me.ASFeld.SelectedItem = Me.AAdr_Anz.SortedColumn.HeaderText
+            ' Mono's ComboBox drops its choice for a header not in the list ("Kunden-Nr", "Straße"); Windows keeps it
+            If Me.ASFeld.SelectedIndex = -1 Then Me.ASFeld.SelectedIndex = feld
             Me.ASWert.Focus()
         Catch ex As Exception
             Me.ASFeld.SelectedIndex = 1

@@ -73,6 +73,8 @@ Public Class EAdrNeu
             ' database.
             .EAdressenBindingSource.EndEdit()
             .EAdressenTableAdapter.Update(Empfaenger.Db_auf_off.EAdressen)
+            ' Mono's grid shows blank rows for rows added through the list until it is rebuilt
+            .EAdressenBindingSource.ResetBindings(False)
         End With
 
         ' In new mode the cleared form stays open for the next address. In edit mode, setting

@@ -132,6 +132,8 @@ Public Class Empfaenger
         ' doubled so they stay inside the filter's string literals.
         Me.EAdressenBindingSource.Filter = esfeldname + ">='" + esende.Replace("'", "''") + "' and " + esfeldname + "<='" + suchfeld.Replace("'", "''") + "'"
         Me.EAdressenBindingSource.Sort = esfeldname + " ASC"
+        ' Mono's grid doesn't take the list's sort for its SortedColumn, which CellContentClick reads
+        Me.EAdr_Anz.Sort(Me.EAdr_Anz.Columns(esfeldname), System.ComponentModel.ListSortDirection.Ascending)
         ' Checked only after filtering, because RowCount reflects the filtered rows. A row index
         ' past the end falls back to the first row.
         If (cbzeile > (Me.EAdr_Anz.RowCount - 1)) Then

@@ -276,7 +276,7 @@ Public Class ErfassungTests
                              If Convert.ToString(r.Cells(0).Value) = nr Then e.EAdr_Anz.CurrentCell = r.Cells(1)
                          Next
                      End Sub
-        Dim bedienbar As Boolean
+        Dim bedienbar As Boolean, zeilen As Integer() = Nothing
         Antwort(Fuer(Of Empfaenger)(Sub(e)
                                          bedienbar = e.ENeu.CanSelect
                                          If Not bedienbar Then e.DialogResult = DialogResult.Cancel : Return
@@ -286,6 +286,7 @@ Public Class ErfassungTests
                                                                        n.EmpfAbbr.PerformClick()
                                                                    End Sub))
                                          e.ENeu.PerformClick()
+                                         zeilen = {e.EAdr_Anz.Rows.Count, e.EAdressenBindingSource.Count}
                                          waehle(e, "T-PFL1")
                                          Antwort(Fuer(Of EAdrNeu)(Sub(n)
                                                                        n.ETele.Text = "030 999"
@@ -299,9 +300,30 @@ Public Class ErfassungTests
                                      End Sub))
         Tu(Sub() F.StartMenu.ÄndernToolStripMenuItem1.PerformClick())
         Assert.IsTrue(bedienbar, "Empfaenger nicht bedienbar")
+        Assert.AreEqual(zeilen(1), zeilen(0), "no blank rows after adding")
         Assert.AreEqual({"Pflege Eins", "030 999"}, Zeile("select Name1, Telefon from EAdressen where Nr = 'T-PFL1'"))
         Assert.AreEqual(anzahl + 1, Abfrage("select * from EAdressen").Rows.Count, "only the address chosen is deleted")
         Assert.AreEqual(0, Abfrage("select * from EAdressen where Nr = 'T-PFL2'").Rows.Count)
+    End Sub
+
+    <Test>
+    Public Sub J30_EmpfaengerNachSucheAendern()
+        Abfrage("insert into EAdressen (Nr, Name1, Strasse, HNr, LKZ, PLZ, Ort) values ('K-300', 'Suche Alt', 'Lindenweg', '9', 'D', '10117', 'Berlin')")
+        Antwort(Fuer(Of Empfaenger)(Sub(e)
+                                         e.EAdressenTableAdapter.Fill(e.Db_auf_off.EAdressen)
+                                         e.ESFeld.Focus()
+                                         e.ESFeld.SelectedIndex = 0
+                                         e.ESWert.Text = "K-3"
+                                         Zeilenklick(e.EAdr_Anz, "Nr", "K-300")
+                                         Antwort(Fuer(Of EAdrNeu)(Sub(n)
+                                                                       n.EName.Text = "Suche Neu"
+                                                                       n.EmpfSpei.PerformClick()
+                                                                   End Sub))
+                                         e.EAend.PerformClick()
+                                         e.Zurueck1.PerformClick()
+                                     End Sub))
+        Tu(Sub() F.StartMenu.ÄndernToolStripMenuItem1.PerformClick())
+        Assert.AreEqual({"Suche Neu"}, Zeile("select Name1 from EAdressen where Nr = 'K-300'"))
     End Sub
 
     <Test>

@@ -42,6 +42,43 @@ Public Class FormularTests
     End Sub
 
     <Test>
+    Public Sub J33_AbsenderAendernNachSortierungUndSuche()
+        For Each a In {"'4790', 'Zweigwerk', 'Udo Zweig'", "'4705', 'Filiale Süd', 'Ina Süd'"}
+            Abfrage("insert into AAdressen (KdNr, Name1, Ansprech, Strasse, HNr, LKZ, PLZ, Ort) values (" & a & ", 'Ring', '1', 'D', '01187', 'Dresden')")
+        Next
+        Antwort(Fuer(Of Absender)(Sub(a)
+                                       ' the list in ID order, as the program's start shows it
+                                       a.AAdressenTableAdapter.Fill(a.Db_auf_off.AAdressen)
+                                       a.AAdr_Anz.Sort(a.AAdr_Anz.Columns("ID"), System.ComponentModel.ListSortDirection.Ascending)
+                                       Zeilenklick(a.AAdr_Anz, "KdNr", "4790")
+                                       Antwort(Fuer(Of AAdrNeu)(Sub(n)
+                                                                     n.AAdr.Text = "Werkstraße"
+                                                                     n.AbsSpei.PerformClick()
+                                                                 End Sub))
+                                       a.AAend.PerformClick()
+                                       a.ASFeld.Focus()
+                                       a.ASFeld.SelectedItem = "Strasse"
+                                       a.ASWert.Text = "Werk"
+                                       Zeilenklick(a.AAdr_Anz, "KdNr", "4790")
+                                       Antwort(Fuer(Of AAdrNeu)(Sub(n)
+                                                                     n.ATele.Text = "0351 479"
+                                                                     n.AbsSpei.PerformClick()
+                                                                 End Sub))
+                                       a.AAend.PerformClick()
+                                       a.AZurueck.PerformClick()
+                                   End Sub))
+        Tu(Sub() F.StartMenu.ÄndernToolStripMenuItem2.PerformClick())
+        Dim t = Abfrage("select KdNr, Strasse, Telefon, Name1 || ' - ' || Ansprech from AAdressen order by Name1")
+        Assert.AreEqual({"4790"}, t.Select("Strasse = 'Werkstraße'").Select(Function(r) r(0)), "only the sender chosen is changed")
+        Assert.AreEqual("0351 479", t.Select("KdNr = '4790'")(0)(2))
+        ' the entry screen lists every sender, and the one chosen is the one taken
+        Dim liste = Hole(Function() F.StartMenu.Absend.Items.Cast(Of String)().OrderBy(Function(x) x).ToList())
+        Assert.AreEqual(t.Rows.Cast(Of DataRow)().Select(Function(r) r(3)), liste)
+        Tu(Sub() F.StartMenu.Absend.SelectedItem = "Filiale Süd - Ina Süd")
+        Assert.AreEqual("4705", Hole(Function() F.StartMenu.ANr.Text))
+    End Sub
+
+    <Test>
     Public Sub J31_ImportEmpfaenger()
         Dim datei = Path.Combine(Daten, "empfaenger.csv")
         File.WriteAllLines(datei, {"Nr;Name1;Strasse;HNr;LKZ;PLZ;Ort;DeuEng",

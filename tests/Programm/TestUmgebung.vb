@@ -183,6 +183,14 @@ Public MustInherit Class ProgrammTest
         Return Sub(f) a(CType(f, T))
     End Function
 
+    ''' <summary>A click of a person on the row of the grid whose cell in column spalte holds wert.</summary>
+    Protected Shared Sub Zeilenklick(g As DataGridView, spalte As String, wert As String)
+        Dim z = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(spalte).Value) = wert)
+        g.CurrentCell = z.Cells(1)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(g, {New DataGridViewCellEventArgs(1, z.Index)})
+    End Sub
+
     ''' <summary>Rows of a query on the program's database file.</summary>
     Protected Function Abfrage(sql As String, ParamArray werte() As Object) As DataTable
         Using c As New SqliteConnection("Data Source=" & Daten & "ELDEDEXAuft.mdb")
