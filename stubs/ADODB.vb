@@ -173,8 +173,8 @@ Namespace ADODB
 
         Private _quelle As String
         Public Sub MoveFirst()
-            ' A forward-only cursor runs its query again, as ADO does.
-            If CursorType = CursorTypeEnum.adOpenForwardOnly AndAlso _modus = 0 Then Close() : Open(_quelle)
+            ' A forward-only cursor runs its query again, as ADO does; a dynamic one shows what others changed.
+            If (CursorType = CursorTypeEnum.adOpenForwardOnly OrElse CursorType = CursorTypeEnum.adOpenDynamic) AndAlso _modus = 0 Then Close() : Open(_quelle)
             If _zeilen.Count = 0 Then KeinSatz()
             Gehe(0)
         End Sub

@@ -111,6 +111,11 @@ Public Class ImportTests
         Assert.AreEqual({"Ersatzteile", "Ersatzteile"}, Abfrage("select inhalt from Auftrag where Ref1 like 'IMP-M-%'").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Assert.AreEqual(pfad, Hole(Function() Einstellungen().ImpDatei))
         Assert.IsFalse(File.Exists(pfad), "file deleted after import")
+        ' an automatic import afterwards draws the number after the manual import's
+        Datei("auto", "auftr4.csv", "IMP-N")
+        AutoStart()
+        AutoStopp()
+        Assert.AreEqual(Naechste(express), Auftraege("IMP-N").Rows(0)(0))
     End Sub
 
     <Test>
