@@ -20,6 +20,15 @@ Public Class FormularTests
         Assert.AreEqual("Lager Nord - Eva Nord", Hole(Function() F.StartMenu.Absend.Text))
     End Sub
 
+    ''' <summary>"Ändern" on the chosen sender, then the dialog's fields set by felder and "Speichern".</summary>
+    Private Shared Sub Aendern(a As Absender, felder As Action(Of AAdrNeu))
+        Antwort(Fuer(Of AAdrNeu)(Sub(n)
+                                      felder(n)
+                                      n.AbsSpei.PerformClick()
+                                  End Sub))
+        a.AAend.PerformClick()
+    End Sub
+
     <Test>
     Public Sub J33_AbsenderAendern()
         Dim bedienbar As Boolean
@@ -28,11 +37,7 @@ Public Class FormularTests
                                        If Not bedienbar Then a.DialogResult = DialogResult.Cancel : Return
                                        a.ASWert.Text = KundenNr
                                        a.AAdr_Anz.CurrentCell = a.AAdr_Anz.Item(1, 0)
-                                       Antwort(Fuer(Of AAdrNeu)(Sub(n)
-                                                                     n.ATele.Text = "0351 7654321"
-                                                                     n.AbsSpei.PerformClick()
-                                                                 End Sub))
-                                       a.AAend.PerformClick()
+                                       Aendern(a, Sub(n) n.ATele.Text = "0351 7654321")
                                        a.AZurueck.PerformClick()
                                    End Sub))
         Tu(Sub() F.StartMenu.ÄndernToolStripMenuItem2.PerformClick())
@@ -51,20 +56,12 @@ Public Class FormularTests
                                        a.AAdressenTableAdapter.Fill(a.Db_auf_off.AAdressen)
                                        a.AAdr_Anz.Sort(a.AAdr_Anz.Columns("ID"), System.ComponentModel.ListSortDirection.Ascending)
                                        Zeilenklick(a.AAdr_Anz, "KdNr", "4790")
-                                       Antwort(Fuer(Of AAdrNeu)(Sub(n)
-                                                                     n.AAdr.Text = "Werkstraße"
-                                                                     n.AbsSpei.PerformClick()
-                                                                 End Sub))
-                                       a.AAend.PerformClick()
+                                       Aendern(a, Sub(n) n.AAdr.Text = "Werkstraße")
                                        a.ASFeld.Focus()
                                        a.ASFeld.SelectedItem = "Strasse"
                                        a.ASWert.Text = "Werk"
                                        Zeilenklick(a.AAdr_Anz, "KdNr", "4790")
-                                       Antwort(Fuer(Of AAdrNeu)(Sub(n)
-                                                                     n.ATele.Text = "0351 479"
-                                                                     n.AbsSpei.PerformClick()
-                                                                 End Sub))
-                                       a.AAend.PerformClick()
+                                       Aendern(a, Sub(n) n.ATele.Text = "0351 479")
                                        a.AZurueck.PerformClick()
                                    End Sub))
         Tu(Sub() F.StartMenu.ÄndernToolStripMenuItem2.PerformClick())

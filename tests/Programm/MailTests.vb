@@ -96,24 +96,6 @@ Public Class MailTests
         Assert.AreEqual(vorher, tests())
     End Sub
 
-    ''' <summary>Enters an order of today for the recipient mail in the entry form and saves it; its number.</summary>
-    Private Function Erfassen(mail As String, englisch As Boolean) As String
-        Return Hole(Function()
-                        F.DruEin.VSDruck.Checked = False
-                        With F.StartMenu
-                            If Not .Neu.Enabled Then .VArt.SelectedIndex = 0
-                            .Neu.PerformClick()
-                            .VArt.Text = "Paket" : .AdrCtrl.Checked = False
-                            .EName.Text = "Hotel Elbblick" : .EAdr.Text = "Uferstraße" : .EHnr.Text = "12"
-                            .EPLZ.Text = "01067" : .EOrt.Text = "Dresden" : .Packstueck.Text = "1" : .Gewicht.Text = "3,00"
-                            .EMail.Text = mail : .DeuEng.Checked = englisch
-                            Dim nr = .MEXNr.Text
-                            .Speichern.PerformClick()
-                            Return nr
-                        End With
-                    End Function)
-    End Function
-
     Private Sub Tagesabschluss(ParamArray antworten() As Object)
         Antwort(CType(Sub(f As Form) CType(f, AuftragsBearbeitung).Senden.PerformClick(), Action(Of Form)), "No")
         Antwort(antworten)
@@ -123,7 +105,7 @@ Public Class MailTests
     <Test>
     Public Sub J25_TrackingMailsBeimTagesabschluss()
         Dim de = "kunde" & Kennung & "@empfang.example", en = "customer" & Kennung & "@empfang.example"
-        Dim nrDe = Erfassen(de, False), nrEn = Erfassen(en, True)
+        Dim nrDe = Gespeichert("Hotel Elbblick", de), nrEn = Gespeichert("Hotel Elbblick", en, True)
         Tagesabschluss()
         Dim m = Post(de)
         StringAssert.Contains("Subject: Sendung " & nrDe, m)
@@ -140,7 +122,7 @@ Public Class MailTests
     <Test>
     Public Sub TrackingMailMitFalscherAdresseHaeltTagesabschlussNichtAuf()
         Dim gut = "kunde2" & Kennung & "@empfang.example"
-        Dim nrFalsch = Erfassen("kein empfaenger", False), nrGut = Erfassen(gut, False)
+        Dim nrFalsch = Gespeichert("Hotel Elbblick", "kein empfaenger"), nrGut = Gespeichert("Hotel Elbblick", gut)
         Tagesabschluss("OK")
         Assert.IsTrue(Meldungen.Contains("Fehler EMail-Adresse. Email für Sendungsverfolgung nicht gesendet." & vbCrLf & nrFalsch))
         StringAssert.Contains("SendNr=" & nrGut, Post(gut))

@@ -183,6 +183,24 @@ Public MustInherit Class ProgrammTest
         Return Sub(f) a(CType(f, T))
     End Function
 
+    ''' <summary>Enters a Paket order of today in the entry form and saves it, as a person does; its number.</summary>
+    Protected Shared Function Gespeichert(name As String, Optional mail As String = "", Optional englisch As Boolean = False) As String
+        Return Hole(Function()
+                        F.DruEin.VSDruck.Checked = False
+                        With F.StartMenu
+                            If Not .Neu.Enabled Then .VArt.SelectedIndex = 0
+                            .Neu.PerformClick()
+                            .VArt.Text = "Paket" : .AdrCtrl.Checked = False
+                            .EName.Text = name : .EAdr.Text = "Marktplatz" : .EHnr.Text = "3"
+                            .EPLZ.Text = "04109" : .EOrt.Text = "Leipzig" : .Packstueck.Text = "2" : .Gewicht.Text = "12,50"
+                            .EMail.Text = mail : .DeuEng.Checked = englisch
+                            Dim nr = .MEXNr.Text
+                            .Speichern.PerformClick()
+                            Return nr
+                        End With
+                    End Function)
+    End Function
+
     ''' <summary>A click of a person on the row of the grid whose cell in column spalte holds wert.</summary>
     Protected Shared Sub Zeilenklick(g As DataGridView, spalte As String, wert As String)
         Dim z = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(spalte).Value) = wert)

@@ -10,23 +10,6 @@ Public Class UebertragungTests
         Return Path.Combine(SftpOrdner, name)
     End Function
 
-    ''' <summary>Enters an order of today in the entry form and saves it, as a person does; its number.</summary>
-    Private Function Erfassen(name As String) As String
-        Return Hole(Function()
-                        F.DruEin.VSDruck.Checked = False
-                        With F.StartMenu
-                            If Not .Neu.Enabled Then .VArt.SelectedIndex = 0
-                            .Neu.PerformClick()
-                            .VArt.Text = "Paket" : .AdrCtrl.Checked = False
-                            .EName.Text = name : .EAdr.Text = "Marktplatz" : .EHnr.Text = "3"
-                            .EPLZ.Text = "04109" : .EOrt.Text = "Leipzig" : .Packstueck.Text = "2" : .Gewicht.Text = "12,50"
-                            Dim nr = .MEXNr.Text
-                            .Speichern.PerformClick()
-                            Return nr
-                        End With
-                    End Function)
-    End Function
-
     Private Function Gesendet(nr As String) As Object()
         Return Abfrage("select SendKZ, SendKZ2 from Auftrag where MEXNr = @p0", nr).Rows(0).ItemArray
     End Function
@@ -35,7 +18,7 @@ Public Class UebertragungTests
 
     <Test>
     Public Sub J25_Tagesabschluss()
-        Dim nr = Erfassen("Tagesabschluss Korn")
+        Dim nr = Gespeichert("Tagesabschluss Korn")
         Tu(Sub() Kunden_Offline.My.MySettings.Default.Abholung = "0")
         Antwort(Senden, "No")
         Dim vor = Now.AddSeconds(-1)
@@ -58,7 +41,7 @@ Public Class UebertragungTests
 
     <Test>
     Public Sub J25_TagesabschlussNichtBeiOffenemAuftragOderFehlerDerUebertragung()
-        Dim nr = Erfassen("Tagesabschluss Fehler")
+        Dim nr = Gespeichert("Tagesabschluss Fehler")
         Antwort(Senden, "OK")
         Tu(Sub()
                F.StartMenu.VArt.SelectedIndex = 0
@@ -80,7 +63,7 @@ Public Class UebertragungTests
 
     <Test>
     Public Sub J26_BeendenNurNachTagesabschluss()
-        Dim nr = Erfassen("Beenden Korn")
+        Dim nr = Gespeichert("Beenden Korn")
         Dim geschlossen As Integer
         Dim halt As FormClosingEventHandler = Sub(s, e)
                                                   geschlossen += 1
