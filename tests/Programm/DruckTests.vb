@@ -116,6 +116,32 @@ Public Class DruckTests
     End Sub
 
     <Test>
+    Public Sub TagesabschlussSpaltenBleibenGetrennt()
+        ' every shipped shipping type; reference, recipient and place in capitals, longer than the list's cuts
+        Dim seit = Now.AddSeconds(-1)
+        Abfrage("insert into Auftrag (MEXNr, Ref1, EName, ELKZ, EPLZ, EOrt, Gewicht, Packstueck, VArt, AuftDat, SendKZ, SendKZ2)" &
+                " select '0994711109' || SortFeld, 'RECHNUNG 2026/0815', 'WIENER WERKSTÄTTEN GMBH', 'D', '41061', 'MÖNCHENGLADBACH'," &
+                " 12.5, 2, Bez, @p0, 0, 0 from VersArt", Date.Today)
+        Tu(Sub()
+               F.StartMenu.print2 = "PDF"
+               F.StartMenu.DruckTag(True, False, True)
+           End Sub)
+        Dim zahl = Function(g As System.Text.RegularExpressions.Group) Double.Parse(g.Value, Globalization.CultureInfo.InvariantCulture)
+        Dim woerter = System.Text.RegularExpressions.Regex.Matches(Pdf(seit, "099471110903"), "xMin=""([\d.]+)"" yMin=""([\d.]+)"" xMax=""([\d.]+)"" yMax=""[\d.]+"">([^<]+)<").
+            Cast(Of System.Text.RegularExpressions.Match)().Select(Function(m) New With {.x0 = zahl(m.Groups(1)), .y = zahl(m.Groups(2)), .x1 = zahl(m.Groups(3)), .t = m.Groups(4).Value}).ToList()
+        Dim titel = {"Sendungsnr.", "Referenz", "Empfänger", "Ort", "Versandart", "Pakete", "Gewicht"}.Select(Function(t) woerter.First(Function(w) w.t = t)).ToList()
+        Dim spalten = titel.Select(Function(w) w.x0).ToList()
+        Dim spalte = Function(x As Double) spalten.FindLastIndex(Function(s) s <= x + 0.5)
+        ' titles, five orders and the sum: each word ends before the next column that holds a word of its row, the last 5 mm before the page's edge
+        Dim zeilen = woerter.Where(Function(w) w.y > titel(0).y - 1 AndAlso w.y < titel(0).y + 6 * 13.6 + 1).ToList()
+        Assert.AreEqual(6, zeilen.Where(Function(w) w.t.StartsWith("0994711109") Or w.t = "Summe:").Count())
+        For Each w In zeilen
+            Dim rechts = zeilen.Where(Function(v) Math.Abs(v.y - w.y) < 1 AndAlso spalte(v.x0) > spalte(w.x0)).Select(Function(v) spalten(spalte(v.x0))).DefaultIfEmpty(595 - 14).Min()
+            Assert.Less(w.x1, rechts, w.t & " runs into the next column")
+        Next
+    End Sub
+
+    <Test>
     Public Sub J40_Druckerlisten()
         Dim listen As String = ""
         Antwort(CType(Sub(f As Form)
