@@ -37,7 +37,7 @@ Partial Public Class StartMenu
                     zeile = 1
                 End If
                 TagZeile(blz, zeile, {Wert(rsTag, "MEXNr"), Strings.Left(Wert(rsTag, "Ref1"), 12), Strings.Left(Wert(rsTag, "EName"), 21),
-                    Strings.Left(Wert(rsTag, "ELKZ") & "-" & Wert(rsTag, "EPLZ") & " " & Wert(rsTag, "EOrt"), 19), Strings.Left(Wert(rsTag, "VArt"), 11),
+                    Strings.Left(Wert(rsTag, "ELKZ") & "-" & Wert(rsTag, "EPLZ") & " " & Wert(rsTag, "EOrt"), 17), Strings.Left(Wert(rsTag, "VArt"), 11),
                     Wert(rsTag, "Packstueck"), Wert(rsTag, "Gewicht", "0.00") & " kg"}, FontStyle.Regular)
                 anz += 1
                 pak += rsTag.Fields("Packstueck").Value
@@ -53,7 +53,7 @@ Partial Public Class StartMenu
     End Sub
 
     Private Sub TagZeile(ByVal blz As Integer, ByVal zeile As Integer, ByVal werte() As String, ByVal stil As FontStyle)
-        Dim spx() As Single = {20, 43, 68, 112, 151, 175, 187}
+        Dim spx() As Single = {20, 43, 69, 116, 151, 176, 188}
         For sp As Integer = 0 To werte.Length - 1
             Module1.pt(blz, sp, zeile) = werte(sp)
             Module1.psp(blz, sp, zeile) = spx(sp)

@@ -120,7 +120,7 @@ Public Class DruckTests
         ' every shipped shipping type; reference, recipient and place in capitals, longer than the list's cuts
         Dim seit = Now.AddSeconds(-1)
         Abfrage("insert into Auftrag (MEXNr, Ref1, EName, ELKZ, EPLZ, EOrt, Gewicht, Packstueck, VArt, AuftDat, SendKZ, SendKZ2)" &
-                " select '0994711109' || SortFeld, 'RECHNUNG 2026/0815', 'WIENER WERKSTÄTTEN GMBH', 'D', '41061', 'MÖNCHENGLADBACH'," &
+                " select '0994711109' || SortFeld, 'RECHNUNG 2026/0815', 'NORDDEUTSCHE MÖBELWERKE GMBH', 'D', '41061', 'MÖNCHENGLADBACH'," &
                 " 12.5, 2, Bez, @p0, 0, 0 from VersArt", Date.Today)
         Tu(Sub()
                F.StartMenu.print2 = "PDF"
