@@ -251,6 +251,9 @@ Partial Module Module1
         Return Encoding.UTF8.GetString(XorSchl(Convert.FromBase64String(text), schluessel))
     End Function
 
+    ''' <summary>
+    ''' Customer number encrypted and encoded for the URL.
+    ''' </summary>
     Public Function Krypt2(ByVal kunde As String) As String
         Return Uri.EscapeDataString(Krypt(kunde, "<encryption-key>"))
     End Function
