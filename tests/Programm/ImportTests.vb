@@ -164,7 +164,8 @@ Public Class ImportTests
         Assert.AreEqual({Naechste(express), Naechste(Naechste(express)), paket},
                         {Auftraege("IMP-T").Rows(0)(0), Frei("EXPRESS NATIONAL"), Frei("Paket")})
         Assert.IsFalse(File.Exists(pfad), "file deleted after import")
-        Dim log = Directory.GetFiles(Daten & "auto", "Mex*.log").SelectMany(Function(d) File.ReadAllLines(d)).Where(Function(z) z.StartsWith("IMP-A-")).ToList()
+        ' one log file a second: read in the order they were written
+        Dim log = Directory.GetFiles(Daten & "auto", "Mex*.log").OrderBy(Function(d) d).SelectMany(Function(d) File.ReadAllLines(d)).Where(Function(z) z.StartsWith("IMP-A-")).ToList()
         Assert.AreEqual({"IMP-A-1;" & express, "IMP-A-2;" & gener}, log)
     End Sub
 
