@@ -206,24 +206,24 @@ Public Class FtpClientTests
 
     <Test>
     Public Sub ListenDurchgehen()
-        AufServer("a.csv", "b.txt", "c.CSV", "d.csv")
-        Dim l = Liste()
-        Dim csv = l.Where(Function(x) x.ToUpper.EndsWith(".CSV")).ToList()
-        ' fListnext does nothing while the index is 0, fListfirstMatch never returns entry 0
+        ' Only CSV files at first, so the first listed entry is one of them
+        AufServer("a.csv", "c.CSV", "d.csv")
+        Dim csv = Liste()
         Dim n As String = ""
-        f.fListfirst(Ordner, n)
-        CollectionAssert.AreEqual(If(l(0) = csv(0), csv.Take(1), csv), Weiter(n, False))
-        f.fListfirstMatch(Ordner, n, "*.csv")
-        CollectionAssert.AreEqual(csv.Where(Function(x) x <> l(0)), Weiter(n, False))
-
         Dim t As Date
+        f.fListfirst(Ordner, n)
+        CollectionAssert.AreEqual(csv, Weiter(n, False))
+        f.fListfirstMatch(Ordner, n, "*.csv")
+        CollectionAssert.AreEqual(csv, Weiter(n, False))
+        f.fListfirstMatch2(Ordner, n, "*.CSV", t)
+        CollectionAssert.AreEqual(csv, Weiter(n, True))
+        f.fListfirstMatch2(Ordner, n, "?.CSV", t)
+        Assert.AreEqual("", n)
+
+        AufServer("b.txt")
         f.fListfirstMatch2(Ordner, n, "*.TXT", t)
         Assert.AreEqual("b.txt", n)
         Assert.AreEqual(Date.Today, t.Date)
-        f.fListfirstMatch2(Ordner, n, "?.CSV", t)
-        Assert.AreEqual("", n)
-        f.fListfirstMatch2(Ordner, n, "*.CSV", t)
-        CollectionAssert.AreEqual(If(l(0) = csv(0), csv.Take(1), csv), Weiter(n, True))
     End Sub
 
     <Test>

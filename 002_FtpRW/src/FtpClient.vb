@@ -9,6 +9,7 @@ Imports System.Net
 Public Class FtpClient
 
     Private FtpReq As FtpWebRequest
+    Private FtpProxy As IWebProxy
     Private FtpUri As Uri
     Private FtpFileUri As Uri
     Private Server As String
@@ -23,9 +24,9 @@ Public Class FtpClient
     Private Data_Array As Array      ' Datei-Array vom FTP-Server
     ''' <summary>
     ''' This is the index of the last returned entry. fListnext and fListnext2 do nothing while it
-    ''' is 0, and Datnam keeps its old value then.
+    ''' is -1, and Datnam keeps its old value then.
     ''' </summary>
-    Private DatIdx As Integer ' Index für Datnext
+    Private DatIdx As Integer = -1 ' Index für Datnext
     Private Smatch As String
 
     Public Function FtpOpen(ByVal User As String, ByVal FtpServer As String, ByVal FTP_P As String) As Boolean
@@ -61,6 +62,7 @@ Public Class FtpClient
                     FtpReq.Proxy = New WebProxy(FTP_P)
                 End If
             End If
+            FtpProxy = FtpReq.Proxy
             FtpOpen = True
         Catch ex As Exception
             MsgBox("FEHLER: FTP-Server -> " & ex.Message, MsgBoxStyle.Critical, "Fehler")
@@ -68,7 +70,7 @@ Public Class FtpClient
         End Try
         ' The reset happens on success and failure alike, so fListnext does nothing until a new
         ' first call.
-        DatIdx = 0
+        DatIdx = -1
     End Function
 
     Public Sub DeleteFile(ByVal Datei As String)
@@ -106,6 +108,7 @@ Public Class FtpClient
             End If
             Response.Close()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -127,8 +130,8 @@ Public Class FtpClient
         ' Active mode is used here and in fListnext2, but not in the other listing requests.
         FtpReq.UsePassive = False   ' 04.10.2010 - Test ohne Passive 
         FtpReq.Method = WebRequestMethods.Ftp.ListDirectory
-        Dim response As FtpWebResponse
-        Dim reader As StreamReader
+        Dim response As FtpWebResponse = Nothing
+        Dim reader As StreamReader = Nothing
         Dim responseStream As Stream
         Try
             response = FtpReq.GetResponse()
@@ -138,6 +141,8 @@ Public Class FtpClient
             response.Close()
             reader.Close()
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
+            If response IsNot Nothing Then response.Close()
             MsgBox("FEHLER: Konnte FTP-Verzeichnis nicht auslesen !", MsgBoxStyle.Critical, "Fehler")
             Daten = ""
         End Try
@@ -239,9 +244,9 @@ Public Class FtpClient
             End If
             If mfiles = 2 Then
                 If Data_Array.Length > 0 Then
-                    ' This loop starts at 1, so the first listed entry is never returned. A
-                    ' returned DatIdx is therefore always above 0.
-                    For i = 1 To Data_Array.Length - 1
+                    ' This loop starts at 0, so the first listed entry can be returned. A
+                    ' returned DatIdx is therefore 0 or above.
+                    For i = 0 To Data_Array.Length - 1
                         dir_array = Split(Data_Array(i).ToString, ".")
                         If dir_array.Length > 0 Then
                             If dir_array(dir_array.Length - 1).ToString.ToUpper = Smatch.Substring(2) Then
@@ -360,7 +365,7 @@ Public Class FtpClient
     Public Sub fListnext(ByRef Datnam As String)
         Dim dir_array As Array   ' Verzeichniseinträge zwischenspeichern
         Dim i As Integer
-        If DatIdx > 0 Then
+        If DatIdx >= 0 Then
             If Data_Array.Length > 0 Then
                 ' This compares only the extension via Smatch.Substring(2), so it pairs with
                 ' fListfirst or fListfirstMatch. fListnext2 uses Finde and pairs with
@@ -386,7 +391,7 @@ Public Class FtpClient
     Public Sub fListnext2(ByRef Datnam As String, ByRef CrTime As Date)
         Dim dir_array As Array   ' Verzeichniseinträge zwischenspeichern
         Dim i As Integer
-        If DatIdx > 0 Then
+        If DatIdx >= 0 Then
             If Data_Array.Length > 0 Then
                 For i = DatIdx + 1 To Data_Array.Length - 1
                     dir_array = Split(Data_Array(i).ToString, ".")
@@ -425,9 +430,8 @@ Public Class FtpClient
         Dim FtpUpload As FtpWebRequest = WebRequest.Create(FtpFileUri)
         FtpUpload.Credentials = Cred
         FtpUpload.Method = WebRequestMethods.Ftp.UploadFile
-        ' Every listing call replaces FtpReq, so after a listing this copies that request's proxy.
-        ' FtpOpen must have run first, or this throws outside the Try.
-        FtpUpload.Proxy = FtpReq.Proxy
+        ' This uses the proxy that FtpOpen set up, also after a listing call.
+        FtpUpload.Proxy = FtpProxy
         Try ' Write file from document binary to Server FtpUri
             ' #################################################################
             ' Copy the contents of the file to the request stream.
@@ -444,6 +448,7 @@ Public Class FtpClient
             FtpResponse.Close()
             fstr.Close()
         Catch ex As Exception
+            FtpUpload.Abort()
         End Try
         Return (FTPResult)
 
@@ -463,7 +468,8 @@ Public Class FtpClient
         Dim FtpDownload As FtpWebRequest = WebRequest.Create(FtpFileUri)
         FtpDownload.Credentials = Cred
         FtpDownload.Method = WebRequestMethods.Ftp.DownloadFile
-        FtpDownload.Proxy = FtpReq.Proxy
+        FtpDownload.Proxy = FtpProxy
+        Dim FtpStream As FileStream = Nothing
         Try ' Get file from FtpUri and save it to document as binary
             ' The target path is checked before the request. A name leaving LocalPfad throws
             ' IOException and the function returns 0 with nothing written.
@@ -472,7 +478,7 @@ Public Class FtpClient
             Dim FtpResponse As FtpWebResponse = FtpDownload.GetResponse
             ' FileMode.Create truncates an existing file. It is opened only after the server
             ' answered, so a failed request leaves the local file untouched.
-            Dim FtpStream As FileStream = New FileStream(ZielDatei, FileMode.Create)
+            FtpStream = New FileStream(ZielDatei, FileMode.Create)
             Dim responseStream As Stream = FtpResponse.GetResponseStream
             ' Puffer
             Using responseStream
@@ -492,6 +498,8 @@ Public Class FtpClient
             FtpResponse.Close()
             ' Ende FTP Connected # ------------------------------------------------------------------------------------
         Catch ex As Exception
+            If FtpStream IsNot Nothing Then FtpStream.Close()
+            FtpDownload.Abort()
         End Try
         Return (FTPResult)
     End Function
@@ -531,7 +539,7 @@ Public Class FtpClient
         Maske = Split(Match, ".")
         datei = Split(Name, ".")
         dname(0) = Name
-        If dname.Length > 1 Then
+        If datei.Length > 1 Then
             dname(1) = datei(datei.Length - 1)
         Else
             dname(1) = ""
