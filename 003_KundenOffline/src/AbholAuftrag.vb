@@ -173,6 +173,7 @@ Public Class AbholAuftrag
 
     Private Sub Abbis_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Abbis.SelectedIndexChanged
         ' Pushes Bis to Von plus one hour. For example, Von 14:30 makes Bis 15:30.
+        If Not IsDate(Abvon.Text) OrElse Not IsDate(Abbis.Text) Then Exit Sub
         If CDate(Abbis.Text) < DateAdd(DateInterval.Hour, 1, CDate(Abvon.Text)) Then Abbis.Text = Format(DateAdd(DateInterval.Hour, 1, CDate(Abvon.Text)), "HH:mm")
     End Sub
 
@@ -355,7 +356,10 @@ Public Class AbholAuftrag
             orted.Visible = False
             Exit Sub
         End If
-        If sortfeld = 0 Then sortfeld = 1
+        If sortfeld = 0 Then
+            orted.Sort(orted.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
+            sortfeld = 1
+        End If
         eortsuch = eort.Text.ToUpper
         eortsuch = eortsuch.Replace("Ä", "A")
         eortsuch = eortsuch.Replace("Ö", "O")

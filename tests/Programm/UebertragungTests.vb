@@ -98,6 +98,8 @@ Public Class UebertragungTests
                                            a.APLZ.Text = "0410"
                                            a.Aplzeortkey(New KeyEventArgs(Keys.Down), a.OrteD, a.ATele)
                                            a.ATele.Focus()
+                                           ' a start time that is no time leaves the end time as chosen
+                                           a.Abvon.Text = "1x" : a.Abbis.Text = "09:00"
                                            a.AAnspr.Text = "Eva Abhol" : a.ATele.Text = "0341 55"
                                            a.Anzpak.Text = "3" : a.Abbis.Text = "10:30" : a.Abvon.Text = "10:00"
                                            a.Senden.PerformClick()
