@@ -243,7 +243,8 @@ Public Class Absender
             AAdrNeu.ALKZ.Text = ""
         Else
             ' Shows the country description from StartMenu's LaenderKz. If no code matches, ALKZ
-            ' keeps its previous text.
+            ' stays empty.
+            AAdrNeu.ALKZ.Text = ""
             For i = 0 To StartMenu.Db_auf_off.LaenderKz.Count - 1
                 If StartMenu.Db_auf_off.LaenderKz.Item(i).LKZ = Me.AAdr_Anz.Item("LKZ", AAdr_ind).Value Then
                     AAdrNeu.ALKZ.Text = StartMenu.Db_auf_off.LaenderKz.Item(i).Bezeich
@@ -344,8 +345,15 @@ Eintragen:
             ' SortedColumn is Nothing until a column has been sorted; the resulting exception
             ' falls back to searching by Name.
             Dim feld As Integer = Me.ASFeld.SelectedIndex
-            Me.ASFeld.SelectedItem = Me.AAdr_Anz.SortedColumn.HeaderText
-            ' Mono's ComboBox drops its choice for a header not in the list ("Kunden-Nr", "Straße"); Windows keeps it
+            Select Case Me.AAdr_Anz.SortedColumn.Name
+                Case "KdNr"
+                    Me.ASFeld.SelectedIndex = 0
+                Case "Strasse"
+                    Me.ASFeld.SelectedIndex = 3
+                Case Else
+                    Me.ASFeld.SelectedItem = Me.AAdr_Anz.SortedColumn.HeaderText
+            End Select
+            ' Mono's ComboBox drops its choice for a header not in the list ("LKZ", "Telefon"); Windows keeps it
             If Me.ASFeld.SelectedIndex = -1 Then Me.ASFeld.SelectedIndex = feld
             Me.ASWert.Focus()
         Catch ex As Exception
