@@ -56,7 +56,10 @@ Public Class AuftragsBearbeitung
     ''' </summary>
     Private Sub Auft_anz_Context(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellContextMenuStripNeededEventArgs) Handles Auft_anz.CellContextMenuStripNeeded
         If AnzBear.Text = "Drucken" Then
-            If Not strip Is Nothing Then strip.Items.Clear()
+            If Not strip Is Nothing Then
+                strip.Items.Clear()
+                strip.Dispose()
+            End If
             strip = New ContextMenuStrip
             DruckVS.Text = "Druck Versandschein"
             AnzeigVS.Text = "Anzeigen Versandschein"
@@ -65,7 +68,10 @@ Public Class AuftragsBearbeitung
             strip.Items.Add(AnzeigVS)
             strip.Items.Add(SendZurueck)
         Else
-            If Not strip Is Nothing Then strip.Items.Clear()
+            If Not strip Is Nothing Then
+                strip.Items.Clear()
+                strip.Dispose()
+            End If
             strip = New ContextMenuStrip
             AnzeigVS.Text = "Anzeige/Druck Versandschein"
             DruckTL.Text = "Anzeige/Druck Tagesabschluss"
@@ -127,7 +133,8 @@ Public Class AuftragsBearbeitung
 
     Private Sub Auft_anz_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Auft_anz.CellContentDoubleClick
         POD.Visible = False
-        AnzAlt(False)
+        ' In print mode the grid DoubleClick handler (AnzBear_Click) prints the selection.
+        If AnzBear.Text <> "Drucken" Then AnzAlt(False)
     End Sub
 
 
