@@ -265,8 +265,9 @@ Public Class EAdrNeu
     ''' field.
     ''' </summary>
     Private Sub Orted2_cellContentClick(sender As System.Object, e As DataGridViewCellEventArgs) Handles OrteD2.CellClick
-        EPLZ.Text = OrteD2.Item(1, OrteD2.CurrentRow.Index).Value
-        EOrt.Text = OrteD2.Item(2, OrteD2.CurrentRow.Index).Value
+        If e.RowIndex < 0 Then Exit Sub
+        EPLZ.Text = OrteD2.Item(1, e.RowIndex).Value
+        EOrt.Text = OrteD2.Item(2, e.RowIndex).Value
         eort1 = ""
         OrteD2.Visible = False
         ETele.Focus()
