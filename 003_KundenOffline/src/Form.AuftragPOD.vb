@@ -208,8 +208,8 @@ Public Class AuftragPOD
                 Try
 
 
-                    ' Writes the removed rows to the database as deletes. Any exception is
-                    ' reported as a missing record.
+                    ' Writes the removed rows to the database as deletes. On any exception the
+                    ' error is shown and the rows not yet deleted are restored.
                     AuftragTableAdapter.Update(Db_auf_off.Auftrag)
 
 
@@ -217,7 +217,8 @@ Public Class AuftragPOD
                 Catch ex As Exception
 
 
-                    MsgBox("Fehler beim Löschen, Datensatz nicht vorhanden")
+                    Db_auf_off.Auftrag.RejectChanges()
+                    MsgBox("Fehler beim Löschen: " & ex.Message)
                 End Try
                 ZaeSend.Text = Format(Me.Auft_anz.Rows.Count, "######")
             End If
@@ -321,7 +322,7 @@ Public Class AuftragPOD
         If TermAnz.Text = "Alle" Or tsuchvon = tsuchbis Then
             tsuchvon = "01." & Format(DateTime.Today.Month, "00") & "." & Format(DateTime.Today.Year, "0000")
         Else
-            tsuchvon = tsuchvon.AddMonths(-1)
+            tsuchvon = New Date(tsuchvon.Year, tsuchvon.Month, 1).AddMonths(-1)
         End If
         ' The end is the last day of the month: starting on the 1st of February, adding a month
         ' and taking off a day gives the 28th or 29th.
@@ -336,7 +337,7 @@ Public Class AuftragPOD
         If TermAnz.Text = "Alle" Or tsuchvon = tsuchbis Then
             tsuchvon = "01." & Format(DateTime.Today.Month, "00") & "." & Format(DateTime.Today.Year, "0000")
         Else
-            tsuchvon = tsuchvon.AddMonths(1)
+            tsuchvon = New Date(tsuchvon.Year, tsuchvon.Month, 1).AddMonths(1)
         End If
         tsuchbis = tsuchvon.AddMonths(1)
         tsuchbis = tsuchbis.AddDays(-1)
