@@ -49,13 +49,13 @@ Public Class Form4
     Private Sub Speichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Speichern.Click
         Dim Fehler As Boolean 'Programmvariablen
         Dim Z As Integer
-        Fehler = pruef() 'Prüfen ob Einträge vorhanden sind
-        If Fehler Then Exit Sub
-
         If SchDel = True Then  'wenn löschen dann raus
             SchDel = False
-            Exit Sub
+            If EGewicht.Text = "" And ELaenge.Text = "" And EBreite.Text = "" And EHoehe.Text = "" Then Exit Sub
         End If
+
+        Fehler = pruef() 'Prüfen ob Einträge vorhanden sind
+        If Fehler Then Exit Sub
 
         PackListe.Rows.Add()              'Dazugefügtes Element
         Z = PackListe.Rows.Count - 1

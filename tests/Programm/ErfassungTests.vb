@@ -57,6 +57,8 @@ Public Class ErfassungTests
         Antwort(Fuer(Of Form4)(Sub(p)
                                     p.EGewicht.Text = "2,5" : p.ELaenge.Text = "40" : p.EBreite.Text = "30" : p.EHoehe.Text = "20"
                                     p.Speichern.PerformClick()
+                                    ' an entry cleared with Löschen does not keep the next one out
+                                    p.EGewicht.Text = "9" : p.Loeschen.PerformClick()
                                     p.EGewicht.Text = "1" : p.ELaenge.Text = "20" : p.EBreite.Text = "20" : p.EHoehe.Text = "10"
                                     p.zurueck.PerformClick()
                                 End Sub))
