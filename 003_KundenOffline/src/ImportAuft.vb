@@ -236,7 +236,7 @@ Public Class ImportAuft
         kennz = ""
         If Doppelt.Checked = True Then kennz = Chr(34)
         If Einfach.Checked = True Then kennz = Chr(39)
-        For i = 0 To szz - 1
+        For i = 0 To szz
             If kennz <> "" Then
                 mtf = False
                 ' Quote tracking: inside a qualified field every separator is replaced by Chr(5),
@@ -263,13 +263,17 @@ Public Class ImportAuft
                 Next
             End If
         Next
+        felder = satz(0).Split(sep)
         If mFeldName.Checked = True Then
             ia = 1
-            felder = satz(0).Split(sep)
+            For v = 0 To felder.Length - 1
+                If Doppelt.Checked Then felder(v) = felder(v).Replace(Chr(34), "")
+                If Einfach.Checked Then felder(v) = felder(v).Replace("'", "")
+            Next
         Else
             ia = 0
             ' Without a header line, the columns are named "Spalte 1", "Spalte 2" and so on,
-            ' numbered from 1. The count comes from the felder array that is already present.
+            ' numbered from 1. The count comes from the fields of the first line.
             For v = 0 To felder.Length - 1 'feldnamen vergeben
                 If Doppelt.Checked Then felder(v) = felder(v).Replace(Chr(34), "")
                 If Einfach.Checked Then felder(v) = felder(v).Replace("'", "")
@@ -336,7 +340,7 @@ Public Class ImportAuft
         End If
         ' satz keeps the raw lines for the next call, so the Chr(5) placeholders must be turned
         ' back into separators here.
-        For i = 0 To szz - 1
+        For i = 0 To szz
             satz(i) = satz(i).Replace(Chr(5), sep)
         Next
     End Sub
@@ -398,7 +402,7 @@ Public Class ImportAuft
 
         If ErrKz Then
             ebmsg = MsgBox("Datenfehler vorhanden, importieren Ja/Nein", MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel)
-            If ebmsg = MsgBoxResult.No Then Exit Sub
+            If ebmsg <> MsgBoxResult.Yes Then Exit Sub
         End If
         PBar1.Visible = True
         PBar1.Minimum = 0
@@ -500,9 +504,9 @@ sprung:
                 If wt = "MEXNr" Then Continue For
                 Try
                     If AuftTab.Fields(wt).Type = ADODB.DataTypeEnum.adBoolean Then
-                        ' A value counts as true when it occurs anywhere in this list,
+                        ' A value counts as true when it equals one of the entries in this list,
                         ' case-insensitive, so "ja", "y" or "true" all give True.
-                        If "J,Y,JA,YES,WAHR,TRUE".LastIndexOf(Vorschau2.Item(k, sa).Value.ToString.ToUpper) <> -1 Then
+                        If Array.IndexOf("J,Y,JA,YES,WAHR,TRUE".Split(","c), Vorschau2.Item(k, sa).Value.ToString.ToUpper) <> -1 Then
                             AuftTab.Fields(wt).Value = True
                         Else
                             AuftTab.Fields(wt).Value = False
@@ -627,6 +631,10 @@ sprung:
                         AuftTab.Fields("MEXNr").Value = "Gener" & Format(n, "00000")
                     End If
                 Else
+                    If AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) <> "Gener" Then
+                        VersArt.Fields("Nr_frei").Value = AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 8) & Format(nummer - 1, "0000")
+                        VersArt.Update()
+                    End If
                     AuftTab.CancelUpdate()
                     Continue For
                 End If
@@ -936,6 +944,7 @@ sprung:
                 zr = Ziel.Items(zk).SubItems(3).Text
                 If zr >= 0 Then
                     zc = zc + 1
+                    If zr >= inhalt.Length Then Continue For
                     If Doppelt.Checked Then inhalt(zr) = inhalt(zr).Replace(Chr(34), "")
                     If Einfach.Checked Then inhalt(zr) = inhalt(zr).Replace(Chr(39), "")
                     If Ziel.Items(zk).SubItems(2).Text = "Zahl" Then
@@ -975,8 +984,9 @@ sprung:
         Dim i, a As Integer
         For i = 0 To AnzZfelder
             For a = 0 To felder.Length - 1
-                ' MEXNr and SendKZ are never assigned automatically. Other names match regardless
-                ' of case.
+                ' Locked fields, MEXNr and SendKZ are never assigned automatically. Other names
+                ' match regardless of case.
+                If Ziel.Items(i).SubItems(1).Text = "gesperrt" Then Exit For
                 If zfelder(i).ToUpper = "MEXNR" Then Exit For
                 If zfelder(i).ToUpper = "SENDKZ" Then Exit For
                 If felder(a).ToUpper = zfelder(i).ToUpper Then
@@ -1037,7 +1047,7 @@ sprung:
             z = "Zielname2Auto"
         End If
         For j = 0 To My.Settings.Item(q).Count - 1
-            For r = 0 To AnzZfelder - 1
+            For r = 0 To AnzZfelder
                 If My.Settings.Item(z)(j) = Ziel.Items(r).SubItems(0).Text Then
                     For k = 0 To felder.Length - 1
                         ' A saved source name that matches a current Quelle column restores the
