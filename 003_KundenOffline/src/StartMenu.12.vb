@@ -77,7 +77,7 @@ rrr:
                 If AuftTab.Fields("AuftDat").Value <> Today Then GoTo rr
                 ' Only rows not yet in an export file are written. A row keeps SendKZ2 set until
                 ' the final pass clears it.
-                If AuftTab.Fields("SendKZ2").Value = False Or AuftTab.Fields("SendKz2").Value Is DBNull.Value Then
+                If AuftTab.Fields("SendKz2").Value Is DBNull.Value OrElse AuftTab.Fields("SendKZ2").Value = False Then
                     If AuftTab.Fields("MEXNr").Value.ToString().Length >= 5 Then
                         If AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) = "Gener" Then GoTo rr
                     End If
@@ -229,6 +229,7 @@ rr:
             ' the success branch. Any other value ends in the transfer error message.
             sendStatus = mcl.DateiSenden(FtpPfad, ExpPfad, CS2.FileName)
             If sendStatus = 0 Then
+                mcl.FtpClose()
                 MsgBox("Daten nicht gesendet. FTP-Übertragungsfehler")
                 auftskz()
                 Exit Sub
