@@ -42,9 +42,9 @@ Partial Public Class StartMenu
         Dim xmlNode As XmlNode
         Dim xmlElem As XmlElement
         ' The dialog is never shown; it only holds the file name and folder. The name is "PUMex",
-        ' then Kunde, then a yyMMdd_hhmmss stamp, so Kunde "123" gives "PUMex123" followed by the
+        ' then Kunde, then a yyMMdd_HHmmss stamp, so Kunde "123" gives "PUMex123" followed by the
         ' stamp and ".xml".
-        xmlName.FileName = "PUMex" & Kunde & Format(Date.Today, "yyMMdd_") & Format(TimeOfDay, "hhmmss") & ".xml"
+        xmlName.FileName = "PUMex" & Kunde & Format(Date.Today, "yyMMdd_") & Format(TimeOfDay, "HHmmss") & ".xml"
         xmlName.InitialDirectory = ExpPfad
         xmlvar(0) = ""
         ' These yes/no flags start as "J" and are set to "N" below when the matching AuftTab field
@@ -193,7 +193,7 @@ Partial Public Class StartMenu
                             xmlTextNode = xmlDoc.CreateTextNode(Format(AuftTab.Fields(typ(k)).Value, "####0.00"))
                     End Select
                 Catch ex As Exception
-
+                    xmlTextNode = xmlDoc.CreateTextNode("")
                 End Try
             End If
             xmlNodes.AppendChild(xmlElem)
@@ -222,6 +222,7 @@ Partial Public Class StartMenu
             schl = mcl.DateiSenden(FtpPfad, ExpPfad, xmlName.FileName)
             If schl = 0 Then
                 MsgBox("Daten nicht gesendet. FTP-Übertragungsfehler")
+                mcl.FtpClose()
                 Exit Sub
             End If
             ' The local copy is removed only after a successful upload.
