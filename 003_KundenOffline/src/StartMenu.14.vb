@@ -110,9 +110,8 @@ Partial Public Class StartMenu
                 End If
 20:             AuftTab.MoveNext()
             Loop
-            ' The name is "Mex" + Kunde + yyMMdd_hhmmss + ".xml". "hh" is the 12-hour clock, so
-            ' 14:05:09 becomes "020509".
-            SaveDlg.FileName = "Mex" + Kunde + Format(Date.Today, "yyMMdd_") + Format(TimeOfDay, "hhmmss") + ".xml"
+            ' The name is "Mex" + Kunde + yyMMdd_HHmmss + ".xml", so 14:05:09 becomes "140509".
+            SaveDlg.FileName = "Mex" + Kunde + Format(Date.Today, "yyMMdd_") + Format(TimeOfDay, "HHmmss") + ".xml"
             SaveDlg.InitialDirectory = ExpPfad
             AuftTab.MoveFirst()
             'Daten Einlesen
@@ -121,13 +120,15 @@ Partial Public Class StartMenu
                 ' a No in the first pass stay out. SendKZ2 True means the order is already in a
                 ' file waiting for upload, and such orders are not written again.
                 If AuftTab.Fields("AuftDat").Value <> Date.Today Then
-                ElseIf AuftTab.Fields("SendKZ2").Value = False Or TypeOf AuftTab.Fields("SendKz2").Value Is DBNull Then
+                ElseIf TypeOf AuftTab.Fields("SendKz2").Value Is DBNull OrElse AuftTab.Fields("SendKZ2").Value = False Then
                     If AuftTab.Fields("MEXNr").Value.ToString.Length >= 5 Then
                         If AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) = "Gener" Then
                             GoTo 40
                         End If
                     End If
                     A = A + 1
+                    ' The pickup total adds the Packstueck field, as tagabschl does.
+                    B = B + AuftTab.Fields("Packstueck").Value
                     AuftTab.Fields("SendKZ2").Value = True
                     ' w0 holds the computed values. The flags start as "J" and become "N" below
                     ' when the matching field is False.
@@ -157,7 +158,7 @@ Partial Public Class StartMenu
                     If AuftTab.Fields("ENachn").Value = False Then w0(5) = "N"
                     If AuftTab.Fields("EZuVers").Value = False Then w0(6) = "N"
                     w0(12) = w0(2)
-                    If InStr(AuftTab.Fields("EZustell").Value, "Briefkasten") > 0 Then w0(15) = "J"
+                    If InStr(AuftTab.Fields("EZustell").Value, "Briefkasten") > 0 Then w0(13) = "J" Else w0(13) = ""
                     ' The pickup date is the order date, with a fixed window of 15:00 to 17:00.
                     w0(10) = FormatDateTime(AuftTab.Fields("AuftDat").Value, DateFormat.ShortDate) : w0(11) = "15:00" : w0(14) = "17:00"
                     w0(16) = AuftTab.Fields("PODMeld").Value.ToString
@@ -214,6 +215,7 @@ Partial Public Class StartMenu
                                         xt = xmlDoc.CreateTextNode(Format(AuftTab.Fields(x0(i)).Value, "####0.00"))
                                 End Select
                             Catch ex As Exception
+                                xt = xmlDoc.CreateTextNode("")
                             End Try
                         End If
                         XmlRoot.AppendChild(cw)
@@ -294,6 +296,7 @@ Partial Public Class StartMenu
             Else
                 i = mcl.DateiSenden(FtpPfad, ExpPfad, SaveDlg.FileName)
                 If i = 0 Then
+                    mcl.FtpClose()
                     MsgBox("Daten nicht gesendet. FTP-Übertragungsfehler")
                     auftskz()
                     Exit Sub
