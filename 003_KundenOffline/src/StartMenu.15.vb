@@ -153,7 +153,7 @@ Partial Public Class StartMenu
 
 
             Do While AuftTab.EOF = False
-                If AuftTab.Fields("SendKZ").Value = False Then
+                If AuftTab.Fields("SendKZ").Value Is System.DBNull.Value OrElse AuftTab.Fields("SendKZ").Value = False Then
                     ' Orders whose MEXNr starts with "Gener" are not counted as unsent.
                     If AuftTab.Fields("MEXNr").Value.ToString.Length >= 5 AndAlso AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) = "Gener" Then
                     Else
@@ -204,10 +204,10 @@ Partial Public Class StartMenu
     Private Sub startmenu_close(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) _
         Handles Me.FormClosing
         ' TagAb is False when the window is closed directly rather than through zurueck1.
-        ' ProgEnde's return value is not used here.
+        ' A False return from ProgEnde cancels the close.
         If TagAb = False Then 'Beenden direkt geklickt
             AuftragsBearbeitung.Beenden.Visible = True
-            ProgEnde(sender, e)
+            If ProgEnde(sender, e) = False Then e.Cancel = True : Exit Sub
         End If
         If DruEin.DbKompr.Checked Then
             DbKompress()
@@ -403,14 +403,14 @@ Partial Public Class StartMenu
     End Sub
 
     Private Sub Preis_Click(sender As System.Object, e As System.EventArgs) Handles Preis.Click
-        ' Packstueck and Gewicht must hold numbers, since the text is converted implicitly.
-        Dim Packst As Integer = Packstueck.Text
-        Dim Gew As Double = Gewicht.Text
+        ' Text in Packstueck or Gewicht that is not a number counts as 0.
+        Dim Packst As Integer : Integer.TryParse(Packstueck.Text, Packst)
+        Dim Gew As Double : Double.TryParse(Gewicht.Text, Gew)
 
         Dim poststr As String
-        poststr = "benutzer=" + Kunde _
-                  + "&ALand=" + ALand.Text + "&APlz=" + APlz.Text + "&ELand=" + ELKZ.Text + "&EPlz=" + EPLZ.Text +
-                  "&EOrt=" + EOrt.Text + "&Gewicht=" + Gewicht.Text + "&VDatum=" + ADat.Text
+        poststr = "benutzer=" + Uri.EscapeDataString(Kunde) _
+                  + "&ALand=" + Uri.EscapeDataString(ALand.Text) + "&APlz=" + Uri.EscapeDataString(APlz.Text) + "&ELand=" + Uri.EscapeDataString(ELKZ.Text) + "&EPlz=" + Uri.EscapeDataString(EPLZ.Text) +
+                  "&EOrt=" + Uri.EscapeDataString(EOrt.Text) + "&Gewicht=" + Uri.EscapeDataString(Gewicht.Text) + "&VDatum=" + Uri.EscapeDataString(ADat.Text)
         If ZNN.Checked Then poststr = poststr + "&NN=" + "NN"
         If ZEBest.Checked Then poststr = poststr + "&EB=" + "EB"
         If ZZVersWert.Text <> "" Then poststr = poststr + "&VWert=" + ZZVersWert.Text

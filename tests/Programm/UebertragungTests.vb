@@ -66,11 +66,13 @@ Public Class UebertragungTests
         Dim nr = Gespeichert("Beenden Korn")
         Dim geschlossen As Integer
         Dim halt As FormClosingEventHandler = Sub(s, e)
-                                                  geschlossen += 1
+                                                  If Not e.Cancel Then geschlossen += 1
                                                   e.Cancel = True
                                               End Sub
         Tu(Sub()
                Kunden_Offline.My.MySettings.Default.Abholung = "0"
+               ' as when no day-end ran before
+               F.StartMenu.TagAb = False
                AddHandler F.StartMenu.FormClosing, halt
            End Sub)
         Try
@@ -78,6 +80,10 @@ Public Class UebertragungTests
             Tu(Sub() F.StartMenu.BeendenToolStripMenuItem.PerformClick())
             Assert.AreEqual("Daten wirklich nicht an PELVARIO senden ?", LetzteMeldung())
             Assert.AreEqual(0, geschlossen, "stays open")
+            ' closing the window asks the same
+            Antwort(Fuer(Of AuftragsBearbeitung)(Sub(a) a.Beenden.PerformClick()), "No")
+            Tu(Sub() F.StartMenu.Close())
+            Assert.AreEqual(0, geschlossen, "the window stays open")
             Assert.AreEqual({False, False}, Gesendet(nr))
             Antwort(Senden, "No")
             Tu(Sub() F.StartMenu.BeendenToolStripMenuItem.PerformClick())
