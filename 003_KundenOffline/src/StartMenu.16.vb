@@ -99,9 +99,10 @@ Partial Public Class StartMenu
                 FileOpen(1, filename, OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
             Catch ex As Exception
                 MsgBox("Fehler beim Öffnen der Importdatei <" & filename & ">")
-                Exit Sub
+                Exit Do
             End Try
 
+            Try
             ' Without a field mapping no rows are read, but the file is still closed and may be
             ' deleted below.
             If My.Settings.Quellname2Auto.Count < 1 Then
@@ -136,8 +137,7 @@ Partial Public Class StartMenu
                     AuftTab.Fields("AuftDat").Value = Date.Today
 
                     ' Without an ANr column, the first sender address is used for every row. An
-                    ' unknown customer number cancels this row and stops reading the rest of the
-                    ' file.
+                    ' unknown customer number cancels only this row.
                     If AnrInd < 0 Then
                         AbsInd = 0
                     Else
@@ -158,14 +158,16 @@ Partial Public Class StartMenu
                         AuftTab.Fields("AOrt").Value = Absender.AAdr_Anz("Ort", AbsInd).Value
                         AuftTab.Fields("ATelefon").Value = Absender.AAdr_Anz("Telefon", AbsInd).Value
                     Else
-                        MsgBox("Kundennummer (ANr) fehlt. Import abgebrochen.")
+                        MsgBox("Kundennummer (ANr) fehlt. Satz übersprungen.")
                         AuftTab.CancelUpdate()
-                        Exit Do
+                        GoTo loopende1
                     End If
                     VersTab.MoveFirst()
-                    VersTab.Find("Bez='" & satz(p).ToString.Trim() & "'")
-                    If VersTab.EOF Then
-                        MsgBox("Ausgewähltes Produkt nicht vorhanden <" & satz(p) & ">")
+                    If p >= 0 Then
+                        VersTab.Find("Bez='" & satz(p).ToString.Trim().Replace("'", "''") & "'")
+                    End If
+                    If p < 0 OrElse VersTab.EOF Then
+                        MsgBox("Ausgewähltes Produkt nicht vorhanden <" & If(p < 0, "", satz(p)) & ">")
                         AuftTab.CancelUpdate()
                     Else
                         AuftTab.Fields("EVon").Value = VersTab.Fields("Von").Value
@@ -180,6 +182,7 @@ Partial Public Class StartMenu
                                     ' The numbers are ADO DataTypeEnum codes: 11 Boolean, 14
                                     ' Decimal, 3 Integer, 131 Numeric, 5 Double, 7 Date, 202
                                     ' VarWChar. Columns of any other type are left unset.
+                                    Try
                                     Select Case AuftTab.Fields(Zielspaltname).Type
                                         Case 11
                                             ' Only an exact "J" stores True; anything else,
@@ -212,6 +215,9 @@ Partial Public Class StartMenu
                                             End If
 
                                     End Select
+                                    Catch ex As Exception
+                                        eleminvalid = True
+                                    End Try
                                     Exit For
                                 End If
                             Next
@@ -347,17 +353,18 @@ Partial Public Class StartMenu
 loopende1:
                 Loop
             End If
-            FileClose(1)
-            ' The import file is deleted only after it has been read and closed, even if reading
-            ' stopped early.
+            Finally
+                FileClose(1)
+            End Try
+            ' The import file is deleted only after it has been read and closed.
             If My.Settings.ImpLoeschAuto Then
                 Kill(filename)
             End If
             ' Dir without arguments continues the pattern search started above.
             datnam = Dir()
         Loop
-        ' This restart is reached only when SendImport completes. The early exit after a failed
-        ' file open skips it and ends polling.
+        ' This restart is reached when SendImport completes, and also after a failed file open
+        ' ends the run early.
         TimerZ = My.Settings.ImportTakt
         Timer1.Start()
     End Sub

@@ -170,14 +170,18 @@ Public Class ImportTests
     End Sub
 
     <Test>
-    Public Sub J34_UnbekanntesProduktUebersprungen()
+    Public Sub J34_UnbekanntesProduktOderKundeUebersprungen()
         Dim pfad = Datei("auto", "auftr2.csv", "IMP-U")
         File.WriteAllText(pfad, File.ReadAllText(pfad).Replace("EXPRESS NATIONAL;", "EXPRES;"))
+        File.WriteAllLines(Daten & "auto/auftr5.csv", {"Ref1;ANr;VArt;Name;EStrasse;EHnr;ELKZ;EPLZ;EOrt;Gewicht;Packstueck",
+                                                       "IMP-K-1;0815;Paket;Kunde Fremd;Marktplatz;3;D;04109;Leipzig;1;1",
+                                                       "IMP-K-2;" & KundenNr & ";Paket;Kunde Eigen;Marktplatz;3;D;04109;Leipzig;1;1"})
         AutoStart()
         AutoStopp()
         Assert.Contains("Ausgewähltes Produkt nicht vorhanden <EXPRES>", Meldungen)
         Dim t = Auftraege("IMP-U")
         Assert.AreEqual({"Import Zwei"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(1)), "the next row is imported")
+        Assert.AreEqual({"Kunde Eigen"}, Auftraege("IMP-K").Rows.Cast(Of DataRow).Select(Function(r) r(1)), "the row after an unknown customer is imported")
     End Sub
 
     <Test>
