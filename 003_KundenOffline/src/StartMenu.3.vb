@@ -113,9 +113,9 @@ Po1:
             ' Exports then go to the folder of the chosen database.
             ExpPfad = DBPfad
             Try
-                My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\KundenOffline", "DatenDB", DBName)
-                My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\KundenOffline", "DatenPfad", DBPfad)
-                My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\KundenOffline", "ExpPfad", DBPfad)
+                My.Computer.Registry.SetValue(hkey, "DatenDB", DBName)
+                My.Computer.Registry.SetValue(hkey, "DatenPfad", DBPfad)
+                My.Computer.Registry.SetValue(hkey, "ExpPfad", DBPfad)
             Catch ex4 As Exception
                 MsgBox("Bitte Schreibrechte Registry prüfen und " & vbCrLf & _
                        "Programm 'als Administrator ausführen'.")
@@ -315,7 +315,7 @@ Po1:
         If Kunde = "" Then
             Kunde = AG_Nr
             Try
-                My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\KundenOffline", "KundNr", Kunde)
+                My.Computer.Registry.SetValue(hkey, "KundNr", Kunde)
             Catch ex4 As Exception
                 MsgBox("Zugriff auf Registry verweigert. Bitte Programm 1x als Administrator ausführen!")
                 GoTo Ende
@@ -335,10 +335,10 @@ Po1:
                 End If
             Next
             ' A search that found no free slot ends one past the last index. At 21 all slots are
-            ' full and this sender is skipped.
+            ' full and this sender is listed but its number is not stored.
             If mcount = 21 Then
                 MsgBox("Anzahl KundenNummern > 20" & vbCrLf & "Bitte mit Pelvario Kontakt aufnehmen")
-                Continue For
+                GoTo weiter
             End If
             KundNr(mcount) = Absender.AAdr_Anz("KdNr", icount).Value
             KundName(mcount) = Absender.AAdr_Anz("Name1", icount).Value
