@@ -269,6 +269,7 @@ fehler:
                     ' File number 2 is also used by VersionsCheck, so the two must never run at
                     ' the same time.
                     FileOpen(2, speicher.InitialDirectory + "/" + speicher.FileName, OpenMode.Input)
+                    Try
                     Do While Not EOF(2)
                         txt = LineInput(2)
                         ' Expected field order: 0 ELDEDEXNr, 1 Packstueck, 2 Gewicht, 3 date, 4
@@ -315,7 +316,9 @@ fehler:
                             AuftTab.Update()
                         End If
                     Loop
+                    Finally
                     FileClose(2)
+                    End Try
                 End If
             End If
         Next
