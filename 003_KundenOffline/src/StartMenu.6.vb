@@ -169,7 +169,7 @@ Partial Public Class StartMenu
             VersTab.Find("SortFeld='" & verstmp & "'")
             ' And binds tighter than Or, so a number is drawn for a new order, for aend_gen, or
             ' for an edit whose number still equals the free number.
-            If aend_gen Or Not aend Or aend And MEXNr.Text = VersTab.Fields("Nr_frei").Value Then
+            If aend_gen OrElse Not aend OrElse (aend AndAlso VersTab.Fields("Nr_frei").Value IsNot DBNull.Value AndAlso MEXNr.Text = VersTab.Fields("Nr_frei").Value) Then
                 If VersTab.Fields("Nr_frei").Value IsNot DBNull.Value AndAlso Trim(VersTab.Fields("Nr_frei").Value.ToString) <> "" Then
                     MEXNr.Text = VersTab.Fields("Nr_frei").Value
                     ' The first 8 characters are the prefix and the rest is the counter. For
@@ -365,15 +365,20 @@ Partial Public Class StartMenu
                 AuftTab.Fields("SendKZ2").Value = False
             End If
             AuftTab.Fields("Zoll").Value = Zoll.Text
-            ' The order is committed before the pickup postcode check. If that check stops the
-            ' save, the order stays saved without a pickup row.
+            ' The pickup postcode is checked before the order is committed. If that check stops
+            ' the save, the order is not written.
+            If Lpu Then
+                ind = EPLZSuchen(AbLand, AbPLZ, AbOrt)
+                If ind > 0 Then
+                    AuftTab.CancelUpdate()
+                    Exit Sub
+                End If
+            End If
             AuftTab.Update()
             If AdrCtrl.Checked And Trim(ENr.Text) <> "" Then Spei_EAdr()
             ' The pickup address is saved only when the second tab page exists.
             If TabControl1.TabPages.Count = 2 AndAlso (AAdrCtrl.Checked And Trim(AbID.Text) <> "") Then Spei_AbAdr()
             If Lpu Then
-                ind = EPLZSuchen(AbLand, AbPLZ, AbOrt)
-                If ind > 0 Then Exit Sub
                 If AbholTab.State = 1 Then AbholTab.Close()
                 ' Doubling single quotes keeps the number a valid SQL literal.
                 AbholTab.Open("Select * from Abholung where MEXNr='" & MEXNr.Text.Replace("'", "''") & "'")

@@ -94,10 +94,16 @@ Public Class ErfassungTests
                    .AbDatum.Text = Date.Today.AddDays(1).ToString("dd.MM.yyyy") : .AbVon.Text = "09:00" : .AbBis.Text = "16:00"
                End With
            End Sub)
-        Dim nr = Hole(Function() F.StartMenu.MEXNr.Text)
-        StringAssert.StartsWith("09947115", nr)
+        StringAssert.StartsWith("09947115", Hole(Function() F.StartMenu.MEXNr.Text))
+        ' a pickup place that does not fit its postcode stops the save before the order is written
+        Tu(Sub() F.StartMenu.AbOrt.Text = "Leipzig")
+        Tu(Sub() F.StartMenu.Speichern.PerformClick())
+        Assert.AreEqual("Ort Leipzig passt nicht zur Postleitzahl 20095.", LetzteMeldung())
+        Assert.AreEqual(0, Abfrage("select * from Auftrag where EName = 'Erfassung Pickup'").Rows.Count)
+        Tu(Sub() F.StartMenu.AbOrt.Text = "Hamburg")
         Tu(Sub() F.StartMenu.Speichern.PerformClick())
         Assert.AreEqual("PickUp-Auftrag gesendet.", LetzteMeldung())
+        Dim nr = CStr(Zeile("select MEXNr from Auftrag where EName = 'Erfassung Pickup'")(0))
         Assert.AreEqual({"PICKUP", True}, Zeile("select VArt, SendKZ from Auftrag where MEXNr = @p0", nr))
         Assert.AreEqual({"Lager Süd", "D", "20095", "Hamburg", "09:00", "16:00"},
                         Zeile("select AbName, AbLKZ, AbPLZ, AbOrt, AbVon, AbBis from Abholung where MEXNr = @p0", nr))
