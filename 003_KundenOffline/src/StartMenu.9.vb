@@ -107,12 +107,12 @@ Partial Public Class StartMenu
                 InLeer2("Adresse2", AbAdr2)
 
                 If EAdTab.Fields("LKZ").Value Is System.DBNull.Value Then
-                    AbLKZ.Text = "Deutschland"
+                    AbLand.Text = "Deutschland"
                 Else
                     For i1 = 0 To LaenderKz.Count - 1
                         With LaenderKz(i1)
                             If .LKZ = EAdTab.Fields("LKZ").Value Then
-                                AbLKZ.Text = .Bezeich
+                                AbLand.Text = .Bezeich
                                 Exit For
                             End If
                         End With
@@ -237,7 +237,7 @@ Partial Public Class StartMenu
     End Sub
 
     Private Sub Abland_Focus(sender As Object, e As EventArgs) Handles AbLand.GotFocus
-        AbLKZ.BackColor = Drawing.Color.Yellow
+        AbLand.BackColor = Drawing.Color.Yellow
     End Sub
 
     Private Sub Eland_LostFocus(sender As Object, e As EventArgs) Handles ELand.LostFocus
@@ -251,8 +251,8 @@ Partial Public Class StartMenu
         End If
     End Sub
     Private Sub Abland_LostFocus(sender As Object, e As EventArgs) Handles AbLand.LostFocus
-        AbLKZ.BackColor = Drawing.Color.White
-        If AbLKZ.Text <> "Deutschland" Then
+        AbLand.BackColor = Drawing.Color.White
+        If AbLand.Text <> "Deutschland" Then
             AbPLZ.MaxLength = 8
         Else
             AbPLZ.MaxLength = 5
@@ -654,7 +654,7 @@ Partial Public Class StartMenu
             ' Pads the text to five characters so a shortened time still parses. Example: "08:3"
             ' becomes "08:3000", then "08:30". Text shorter than two characters makes Substring
             ' throw, which leads to the default branch below.
-            d1 = (ZVon.Text & "000").Substring(0, 5)
+            d1 = (If(ZVon.Text.IndexOf(":") = 1, "0", "") & ZVon.Text & "000").Substring(0, 5)
             ZVon.Text = Format(d1, "HH:mm")
         Catch ex As Exception
             ' Fallback order: the "von" time from VersTab when VArt holds a value, otherwise
@@ -669,7 +669,7 @@ Partial Public Class StartMenu
     End Sub
 
     Private Sub ZBis_focus(sender As Object, e As EventArgs) Handles ZBis.GotFocus
-        If ZVon.TabStop = True Then
+        If ZBis.TabStop = True Then
             ZBis.BackColor = Drawing.Color.Yellow
             ZBis.Select(0, ZBis.Text.Length)
         End If
@@ -687,7 +687,7 @@ Partial Public Class StartMenu
         End If
         Try
             Dim d1 As Date
-            d1 = (ZBis.Text & "000").Substring(0, 5)
+            d1 = (If(ZBis.Text.IndexOf(":") = 1, "0", "") & ZBis.Text & "000").Substring(0, 5)
             ' With PU set, the end time may not be later than VersTab "bis". The comparison is on
             ' strings, so it follows time order only when both sides are two-digit HH:mm. On
             ' overrun the limit is written back and focus returns, skipping the reformat below.
