@@ -15,9 +15,10 @@ Public Class SystemEinstellungen
             Me.VersArtTableAdapter.Update(Me.Db_auf_Auftrag.VersArt)
         Catch ex As Exception
             MsgBox("Datenfehler, bitte korrigieren")
+            Exit Sub
         End Try
 
-        ' Setting DialogResult closes the modal dialog, also after a failed save.
+        ' Setting DialogResult closes the modal dialog after a successful save.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 
