@@ -232,7 +232,8 @@ Public Class SftpSession
                 n(0) = mx2(Idx1)
             End If
         Next Idx1
-        n(1) = mx2(mx2.Length - 1)
+        ' A name without a dot has no extension part.
+        If mx2.Length > 1 Then n(1) = mx2(mx2.Length - 1) Else n(0) = Name : n(1) = ""
 
         For Idx1 = 0 To mx1.Length - 1
 
