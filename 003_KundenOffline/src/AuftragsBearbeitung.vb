@@ -336,7 +336,8 @@ Public Class AuftragsBearbeitung
             Try
                 AuftragTableAdapter.Update(Me.Db_auf_off.Auftrag)
             Catch ex As Exception
-                MsgBox("Fehler beim Löschen, Datensatz nicht vorhanden")
+                Db_auf_off.Auftrag.RejectChanges()
+                MsgBox("Fehler beim Löschen: " & ex.Message)
             End Try
             ' With the "######" format a count of zero gives an empty string rather than "0".
             ZaeSend.Text = Format(Auft_anz.Rows.Count, "######")
@@ -498,7 +499,7 @@ Public Class AuftragsBearbeitung
         If TermAnz.Text = "Alle" Or tsuchvon = tsuchbis Then
             tsuchvon = "01." & Format(Date.Today.Month, "00") & "." & Format(Date.Today.Year, "0000")
         Else
-            tsuchvon = tsuchvon.AddMonths(-1)
+            tsuchvon = New Date(tsuchvon.Year, tsuchvon.Month, 1).AddMonths(-1)
         End If
         ' The end date is the last day of the start month. A start on the 1st of a 30-day month
         ' gives an end on the 30th.
@@ -512,7 +513,7 @@ Public Class AuftragsBearbeitung
         If TermAnz.Text = "Alle" Or tsuchvon = tsuchbis Then
             tsuchvon = "01." & Format(Date.Today.Month, "00") & "." & Format(Date.Today.Year, "0000")
         Else
-            tsuchvon = tsuchvon.AddMonths(1)
+            tsuchvon = New Date(tsuchvon.Year, tsuchvon.Month, 1).AddMonths(1)
         End If
         tsuchbis = tsuchvon.AddMonths(1)
         tsuchbis = tsuchbis.AddDays(-1)
