@@ -183,8 +183,7 @@ Public Class AuftragPOD
         ' answers yes.
         Dim zeilen(mehr - 1) As Integer
         ich = MsgBox("Auftrag wirklich löschen ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
-        ' 6 is the Yes result of MsgBox.
-        If ich = 6 Then 'Löschabfrage abbrechen oder starten
+        If ich = MsgBoxResult.Yes Then 'Löschabfrage abbrechen oder starten
 
             If mehr > 0 Then
                 For geloescht = 0 To mehr - 1

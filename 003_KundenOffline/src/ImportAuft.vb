@@ -620,8 +620,7 @@ sprung:
                 Else
                     ebmsg = MsgBoxResult.Yes
                 End If
-                ' 6 is MsgBoxResult.Yes.
-                If ebmsg = 6 Then
+                If ebmsg = MsgBoxResult.Yes Then
                     If AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) <> "Gener" Then
                         ' A rejected or faulty row gives its drawn number back by setting Nr_frei
                         ' to nummer - 1, the value this row had taken. The row then falls back to

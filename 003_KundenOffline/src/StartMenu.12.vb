@@ -242,9 +242,9 @@ rr:
         End If
         If sendStatus = 1 Then
             docname = "Tagesabschlussprotokoll"
-            ' sendStatus is reused for the answer, where 6 means Yes.
+            ' sendStatus is reused for the answer.
             sendStatus = MsgBox(docname & " drucken", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
-            If sendStatus = 6 Then DruckTag(True, True, True)
+            If sendStatus = MsgBoxResult.Yes Then DruckTag(True, True, True)
             ' The export file is deleted whether or not the protocol was printed.
             Kill(ExpPfad + "/" + CS2.FileName)
             If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close()

@@ -315,8 +315,7 @@ Partial Public Class StartMenu
         If i = 1 Then
             docname = "Tagesabschlussprotokoll"
             i = MsgBox(docname + " drucken", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
-            ' 6 is MsgBoxResult.Yes.
-            If i = 6 Then DruckTag(True, True, True)
+            If i = MsgBoxResult.Yes Then DruckTag(True, True, True)
             Kill(ExpPfad + "/" + SaveDlg.FileName)
             If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close() 'Tabelle neu einlesen
             AuftTab.ActiveConnection = conDb

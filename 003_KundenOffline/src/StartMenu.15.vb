@@ -191,8 +191,7 @@ Partial Public Class StartMenu
                     ProgEnde = False
                 Else
                     Dim taga As Integer = MsgBox("Daten wirklich nicht an PELVARIO senden ?", vbYesNo, "Tagesabschluss")
-                    ' 7 is vbNo.
-                    If taga = 7 Then ProgEnde = False : Exit Function
+                    If taga = MsgBoxResult.No Then ProgEnde = False : Exit Function
                 End If
 
             End If
