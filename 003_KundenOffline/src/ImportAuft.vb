@@ -71,17 +71,15 @@ Public Class ImportAuft
         End If
         For Each fa In AuftTab.Fields
             zfelder(i) = fa.Name
-            ' These are ADO type codes: 11 is boolean, 5, 3, 14 and 131 are double, integer,
-            ' decimal and numeric, 7 is date, and 200 is varchar. Any other type leaves the type
-            ' text empty.
+            ' Any other type leaves the type text empty.
             Select Case AuftTab.Fields(fa.name).Type
-                Case 11
+                Case adBoolean
                     zfeldertyp(i) = "J/N"
-                Case 5, 3, 14, 131
+                Case adDouble, adInteger, adDecimal, adNumeric
                     zfeldertyp(i) = "Zahl"
-                Case 7
+                Case adDate
                     zfeldertyp(i) = "Datum"
-                Case 200
+                Case adVarChar
                     zfeldertyp(i) = "Text"
             End Select
             i = i + 1

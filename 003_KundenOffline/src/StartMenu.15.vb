@@ -11,7 +11,7 @@ Partial Public Class StartMenu
     ''' again. Only orders with an AuftDat are touched.
     ''' </summary>
     Sub auftskz() 'Senden-Kz zurücksetzen, aufgrund Fehler
-        If AuftTab.State = 1 Then AuftTab.Close()
+        If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close()
         AuftTab.ActiveConnection = conDb
         AuftTab.Open("SELECT SendKZ,SendKZ2 from Auftrag where (sendkz=False or Sendkz is null) and SendKZ2=True and not AuftDat is null")
         If AuftTab.RecordCount > 0 Then
@@ -22,7 +22,7 @@ Partial Public Class StartMenu
             Loop
         End If
         ' Reopens the full order set so that later code finds AuftTab open on the usual query.
-        If AuftTab.State = 1 Then AuftTab.Close()
+        If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close()
         AuftTab.ActiveConnection = conDb
         AuftTab.Open("Select * from Auftrag where not AuftDat is null") 'Daten positionieren
     End Sub
@@ -145,7 +145,7 @@ Partial Public Class StartMenu
         Dim ii As Integer
         If AuftTab.RecordCount > 0 Then
             Try
-                If AuftTab.State = 1 Then AuftTab.Close()
+                If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close()
                 AuftTab.Open("Select * from Auftrag where not AuftDat is null")
             Catch ex As Exception
                 Exit Function

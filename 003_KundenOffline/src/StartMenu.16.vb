@@ -179,12 +179,10 @@ Partial Public Class StartMenu
                             For j = 0 To ncols
                                 If kopfzeile(j).ToString = My.Settings.Quellname2Auto(i) Then
                                     Dim Zielspaltname = My.Settings.Zielname2Auto(i)
-                                    ' The numbers are ADO DataTypeEnum codes: 11 Boolean, 14
-                                    ' Decimal, 3 Integer, 131 Numeric, 5 Double, 7 Date, 202
-                                    ' VarWChar. Columns of any other type are left unset.
+                                    ' Columns of any other type are left unset.
                                     Try
                                     Select Case AuftTab.Fields(Zielspaltname).Type
-                                        Case 11
+                                        Case DataTypeEnum.adBoolean
                                             ' Only an exact "J" stores True; anything else,
                                             ' including empty, stores False.
                                             If satz(j) = "J" Then
@@ -192,20 +190,20 @@ Partial Public Class StartMenu
                                             Else
                                                 AuftTab.Fields(Zielspaltname).Value = False
                                             End If
-                                        Case 14
+                                        Case DataTypeEnum.adDecimal
                                             ' The file's decimal point is swapped for a comma
                                             ' before conversion, so "12.5" reads as 12,5 under a
                                             ' comma-decimal culture.
                                             AuftTab.Fields(Zielspaltname).Value = CDec(satz(j).ToString.Replace(".", ","))
-                                        Case 3
+                                        Case DataTypeEnum.adInteger
                                             AuftTab.Fields(Zielspaltname).Value = CInt(satz(j))
-                                        Case 131
+                                        Case DataTypeEnum.adNumeric
                                             AuftTab.Fields(Zielspaltname).Value = CDec(satz(j).ToString.Replace(".", ","))
-                                        Case 5
+                                        Case DataTypeEnum.adDouble
                                             AuftTab.Fields(Zielspaltname).Value = CDbl(satz(j).ToString.Replace(".", ","))
-                                        Case 7
+                                        Case DataTypeEnum.adDate
                                             AuftTab.Fields(Zielspaltname).Value = CDate(satz(j))
-                                        Case 202
+                                        Case DataTypeEnum.adVarWChar
                                             ' Text longer than the column's DefinedSize is cut to
                                             ' fit rather than rejected.
                                             If AuftTab.Fields(Zielspaltname).DefinedSize < Len(satz(j)) Then

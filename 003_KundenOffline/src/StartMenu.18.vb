@@ -8,7 +8,7 @@ Partial Public Class StartMenu
     Private Sub LadenPack(ByVal nr As String)
         Dim z As Integer
         Form4.PackListe.Rows.Clear()
-        If PackstTab.State = 1 Then PackstTab.Close()
+        If PackstTab.State = ADODB.ObjectStateEnum.adStateOpen Then PackstTab.Close()
         PackstTab.ActiveConnection = conDb
         PackstTab.Open("Select * from Packstuecke")
         Do Until PackstTab.EOF

@@ -134,7 +134,7 @@ Po1:
         End Try
 
         DBVTab.ActiveConnection = conDb
-        DBVTab.CursorType = 0
+        DBVTab.CursorType = ADODB.CursorTypeEnum.adOpenForwardOnly
         DBVTab.Open("Select * from DBVersion")
         DBVTab.MoveFirst()
         ' DbUpd is set only after the updater has run. A second mismatch means the update did not
@@ -228,10 +228,10 @@ Po1:
         EAdTab.Open("Select * from EAdressen")
 
         AuftTab.ActiveConnection = conDb
-        ' Static cursor (3) with optimistic locking (3). The static cursor provides RecordCount
+        ' Static cursor (3) with optimistic locking. The static cursor provides RecordCount
         ' and the Bookmark used below.
         AuftTab.CursorType = 3
-        AuftTab.LockType = 3
+        AuftTab.LockType = ADODB.LockTypeEnum.adLockOptimistic
         AuftTab.Open("Select * from Auftrag where not AuftDat is null")
 
         Dim oADOXCat As ADOX.Catalog
@@ -304,7 +304,7 @@ Po1:
 
         AbholTab.ActiveConnection = conDb
         AbholTab.CursorType = 3
-        AbholTab.LockType = 3
+        AbholTab.LockType = ADODB.LockTypeEnum.adLockOptimistic
         AbholTab.Open("Select * from Abholung")
 
         ADat.Text = DateTime.Today
@@ -359,13 +359,13 @@ weiter:
         AuftragsBearbeitung.such3.Items.Insert(0, "")
 
         VersTab.ActiveConnection = conDb
-        VersTab.CursorType = 2
+        VersTab.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
         VersTab.Open("select count(*) as anz from VersArt")
         ' The count is read first. The loop then reads that many rows in SortFeld order.
         mcount = VersTab.Fields("anz").Value
         VersTab.Close()
-        VersTab.CursorType = 2
-        VersTab.LockType = 3
+        VersTab.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
+        VersTab.LockType = ADODB.LockTypeEnum.adLockOptimistic
         VersTab.Open("Select * from VersArt order by SortFeld")
         For icount = 1 To mcount
             VArt.Items.Insert(icount - 1, VersTab.Fields("Bez").Value)

@@ -379,7 +379,7 @@ Partial Public Class StartMenu
             ' The pickup address is saved only when the second tab page exists.
             If TabControl1.TabPages.Count = 2 AndAlso (AAdrCtrl.Checked And Trim(AbID.Text) <> "") Then Spei_AbAdr()
             If Lpu Then
-                If AbholTab.State = 1 Then AbholTab.Close()
+                If AbholTab.State = ADODB.ObjectStateEnum.adStateOpen Then AbholTab.Close()
                 ' Doubling single quotes keeps the number a valid SQL literal.
                 AbholTab.Open("Select * from Abholung where MEXNr='" & MEXNr.Text.Replace("'", "''") & "'")
                 If AbholTab.EOF Then

@@ -185,7 +185,7 @@ Partial Public Class StartMenu
         InLeer("Zoll", Zoll)
 
         ' State 1 is adStateOpen. The recordset must be closed before it can be opened again.
-        If AbholTab.State = 1 Then AbholTab.Close()
+        If AbholTab.State = ADODB.ObjectStateEnum.adStateOpen Then AbholTab.Close()
         ' Single quotes are doubled so the number stays one SQL string literal.
         AbholTab.Open("Select * from Abholung where MEXNr='" + ELDEDEXNr.Text.Replace("'", "''") + "'")
         ' An existing pickup record means the order is sent, not just saved.
@@ -311,8 +311,8 @@ Partial Public Class StartMenu
         ' assumes the selected text exists in VersArt, because the loop never tests EOF. The row
         ' it stops on is the one Einlesen later reads through VersTab.
         VersTab.Close()
-        VersTab.CursorType = 2
-        VersTab.LockType = 3
+        VersTab.CursorType = ADODB.CursorTypeEnum.adOpenDynamic
+        VersTab.LockType = ADODB.LockTypeEnum.adLockOptimistic
         VersTab.Open("Select * from VersArt order by SortFeld")
         VersTab.MoveFirst()
         If VersTab.Fields("Bez").Value = VArt.Text Then

@@ -75,7 +75,7 @@ Partial Public Class StartMenu
         ' first stays in use until Neu or Aendern clear posi, so switching between normal and
         ' generated orders does not reopen the query.
         If Not posi Then
-            If AuftTab.State = 1 Then AuftTab.Close()
+            If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close()
             AuftTab.Open("Select * from Auftrag where (Sendkz=false or Sendkz is null) and not AuftDat is null")
             ' RecordCount is -1 when the cursor cannot count rows. That case also stops here, just
             ' like an empty result.
@@ -116,7 +116,7 @@ weiter1:
 
     Private Sub vor_Click(sender As Object, e As EventArgs) Handles vor.Click
         If Not posi Then
-            If AuftTab.State = 1 Then AuftTab.Close()
+            If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close()
             AuftTab.Open("Select * from Auftrag where (Sendkz=false or Sendkz is null) and not AuftDat is null")
             If AuftTab.RecordCount <= 0 Then Exit Sub
             posi = True
@@ -146,7 +146,7 @@ weiter1:
 
     Private Sub izurueck_Click(sender As Object, e As EventArgs) Handles izurueck.Click
         If Not posi Then
-            If AuftTab.State = 1 Then AuftTab.Close()
+            If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close()
             AuftTab.Open("Select * from Auftrag where (Sendkz=false or Sendkz is null) and not AuftDat is null and MEXNr LIKE 'Gener%'")
             If AuftTab.RecordCount <= 0 Then Exit Sub
             posi = True
@@ -167,7 +167,7 @@ weiter1:
 
     Private Sub ivor_Click(sender As Object, e As EventArgs) Handles ivor.Click
         If Not posi Then
-            If AuftTab.State = 1 Then AuftTab.Close()
+            If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close()
             AuftTab.Open("Select * from Auftrag where (Sendkz=false or Sendkz is null) and not AuftDat is null and MEXNr LIKE 'Gener%'")
             If AuftTab.RecordCount <= 0 Then Exit Sub
             posi = True
