@@ -618,20 +618,15 @@ sprung:
                 Else
                     ebmsg = MsgBoxResult.Yes
                 End If
-                If ebmsg = MsgBoxResult.Yes Then
-                    If AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) <> "Gener" Then
-                        ' A rejected or faulty row gives its drawn number back by setting Nr_frei
-                        ' to nummer - 1, the value this row had taken. The row then falls back to
-                        ' a "Gener" number, so VersArt and AuftTab both have to be updated here.
-                        VersArt.Fields("Nr_frei").Value = AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 8) & Format(nummer - 1, "0000")
-                        VersArt.Update()
-                        AuftTab.Fields("MEXNr").Value = "Gener" & Format(n, "00000")
-                    End If
-                Else
-                    If AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) <> "Gener" Then
-                        VersArt.Fields("Nr_frei").Value = AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 8) & Format(nummer - 1, "0000")
-                        VersArt.Update()
-                    End If
+                If AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) <> "Gener" Then
+                    ' A rejected or faulty row gives its drawn number back by setting Nr_frei
+                    ' to nummer - 1, the value this row had taken. The row then falls back to
+                    ' a "Gener" number, so VersArt and AuftTab both have to be updated here.
+                    VersArt.Fields("Nr_frei").Value = AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 8) & Format(nummer - 1, "0000")
+                    VersArt.Update()
+                    AuftTab.Fields("MEXNr").Value = "Gener" & Format(n, "00000")
+                End If
+                If ebmsg <> MsgBoxResult.Yes Then
                     AuftTab.CancelUpdate()
                     Continue For
                 End If

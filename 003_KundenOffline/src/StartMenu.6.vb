@@ -152,6 +152,12 @@ Partial Public Class StartMenu
             ' A positive result from EPLZSuchen stops the save.
             ind = EPLZSuchen(ELand, EPLZ, EOrt)
             If ind > 0 Then Exit Sub
+            ' The pickup postcode is checked here too, before a number is drawn or the order is
+            ' written.
+            If Lpu Then
+                ind = EPLZSuchen(AbLand, AbPLZ, AbOrt)
+                If ind > 0 Then Exit Sub
+            End If
             If Not aend And Not aend_gen Then
             Else
                 AuftTab.Bookmark = auft_ind
@@ -365,15 +371,6 @@ Partial Public Class StartMenu
                 AuftTab.Fields("SendKZ2").Value = False
             End If
             AuftTab.Fields("Zoll").Value = Zoll.Text
-            ' The pickup postcode is checked before the order is committed. If that check stops
-            ' the save, the order is not written.
-            If Lpu Then
-                ind = EPLZSuchen(AbLand, AbPLZ, AbOrt)
-                If ind > 0 Then
-                    AuftTab.CancelUpdate()
-                    Exit Sub
-                End If
-            End If
             AuftTab.Update()
             If AdrCtrl.Checked And Trim(ENr.Text) <> "" Then Spei_EAdr()
             ' The pickup address is saved only when the second tab page exists.
