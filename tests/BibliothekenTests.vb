@@ -56,6 +56,8 @@ Public Class SftpSessionTests
     <Test>
     Public Sub FalscherBenutzerWirdAbgewiesen()
         Assert.IsFalse(New sftp.SftpSession().FtpOpen("niemand", "127.0.0.1", ""))
+        ' a proxy without a port is refused the same way, without an exception
+        Assert.IsFalse(New sftp.SftpSession().FtpOpen("kunde", "127.0.0.1", "127.0.0.1"))
     End Sub
 
     <Test>

@@ -13,22 +13,23 @@ Public Class SftpSession
         Dim po As String
         Dim i As Integer
 
-        If FTP_P <> "" Then
-            i = InStr(FTP_P, ":")
-            If i > 0 Then
-                pa = FTP_P.Substring(0, i - 1)
-                po = FTP_P.Substring(i)
-            Else
-                pa = FTP_P
-                po = ""
-
-            End If
-            coninfo = New PasswordConnectionInfo(FtpServer, User, "SFTP_PASSWORD_PLACEHOLDER", pt, pa, po)
-        Else
-            coninfo = New PasswordConnectionInfo(FtpServer, User, "SFTP_PASSWORD_PLACEHOLDER")
-        End If
-        sftp = New SftpClient(coninfo)
+        ' A port that is not a number fails inside the Try, so the call returns False.
         Try
+            If FTP_P <> "" Then
+                i = InStr(FTP_P, ":")
+                If i > 0 Then
+                    pa = FTP_P.Substring(0, i - 1)
+                    po = FTP_P.Substring(i)
+                Else
+                    pa = FTP_P
+                    po = ""
+
+                End If
+                coninfo = New PasswordConnectionInfo(FtpServer, User, "SFTP_PASSWORD_PLACEHOLDER", pt, pa, po)
+            Else
+                coninfo = New PasswordConnectionInfo(FtpServer, User, "SFTP_PASSWORD_PLACEHOLDER")
+            End If
+            sftp = New SftpClient(coninfo)
             sftp.Connect()
             Return True
         Catch ex As Exception
