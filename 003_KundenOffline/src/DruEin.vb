@@ -1,10 +1,9 @@
 Public Class DruEin
     ''' <summary>
-    ''' Runs on every activation, not just the first show. Closing a message box or input box
-    ''' reactivates the form and refills the boxes from StartMenu and the settings. That is why the
-    ''' tests call Spei_Registry before opening any dialog.
+    ''' Runs each time the dialog opens, and fills the boxes from StartMenu and the settings.
+    ''' Switching windows or closing a message box keeps what was typed.
     ''' </summary>
-    Private Sub DruEin_Start(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub DruEin_Start(sender As Object, e As EventArgs) Handles Me.Load
         'Drucker
         Drucker1.Text = StartMenu.print1
         Drucker2.Text = StartMenu.print2
@@ -184,7 +183,7 @@ Public Class DruEin
         My.Settings.PodSchLoad = SchPOD.Checked
     End Sub
 
-    Private Sub Proxy_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Proxy_TextChanged(sender As Object, e As EventArgs) Handles Proxy.TextChanged
         StartMenu.ftp_p = Proxy.Text
     End Sub
 

@@ -64,13 +64,20 @@ Public Class MailTests
 
     <Test>
     Public Sub J41_TestEmail()
-        Dim an = "test" & Kennung & "@empfang.example"
+        Dim an = "test" & Kennung & "@empfang.example", getippt = ""
         Antwort(Optionen(Sub(d)
+                             ' what is typed stays when the dialog is activated again
+                             Dim alt = d.SMTPServer.Text
+                             d.SMTPServer.Text = "smtp.anders.example"
+                             GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {EventArgs.Empty})
+                             getippt = d.SMTPServer.Text
+                             d.SMTPServer.Text = alt
                              Antwort(an, "OK")
                              d.TestEmail.PerformClick()
                          End Sub))
         Tu(Sub() F.StartMenu.DruckeinstellungenToolStripMenuItem.PerformClick())
         Assert.AreEqual("E-Mail Test erfolgreich", LetzteMeldung())
+        Assert.AreEqual("smtp.anders.example", getippt)
         Dim m = Post(an)
         StringAssert.Contains("Subject: Test EMail-Versand", m)
         StringAssert.Contains("X-RcptTo: it@versand.example, " & an, m)

@@ -207,5 +207,16 @@ Public Class UebertragungTests
                F.StartMenu.ftp_u = "kunde"
            End Sub)
         Assert.AreEqual("Test SFTP-Verbindung mit Fehler", LetzteMeldung())
+        ' a proxy typed into the dialog is used by the test at once
+        Antwort(CType(Sub(f As Form)
+                          Dim d = CType(f, DruEin)
+                          d.Proxy.Text = "127.0.0.1:9"
+                          d.FtpTest.PerformClick()
+                          d.Proxy.Text = ""
+                          d.zurueck.PerformClick()
+                      End Sub, Action(Of Form)), "OK")
+        Tu(Sub() F.StartMenu.DruckeinstellungenToolStripMenuItem.PerformClick())
+        Assert.AreEqual("Test SFTP-Verbindung mit Fehler", LetzteMeldung())
+        Assert.AreEqual("", Hole(Function() F.StartMenu.ftp_p))
     End Sub
 End Class
