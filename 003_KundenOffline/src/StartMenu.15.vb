@@ -282,7 +282,7 @@ Partial Public Class StartMenu
 
     Private Sub UpdateToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles _
         UpdateToolStripMenuItem.Click
-        Dim ziel As String = "http://www.pelvario.de/Download/SetupClientUpdV3.msi"
+        Dim ziel As String = "https://www.pelvario.de/Download/SetupClientUpdV3.msi"
         System.Diagnostics.Process.Start("xdg-open", ziel)
         ' An empty status makes ProgEnde return right after saving settings when the form closes.
         Status.Text = ""

@@ -126,7 +126,7 @@ Public Class ExternTests
     Public Sub J44_DownloadUpdate()
         Dim n = Zeilen()
         Beendend(Sub() F.StartMenu.UpdateToolStripMenuItem.PerformClick())
-        Assert.AreEqual("http://www.pelvario.de/Download/SetupClientUpdV3.msi", Geoeffnet(n, ".msi"))
+        Assert.AreEqual("https://www.pelvario.de/Download/SetupClientUpdV3.msi", Geoeffnet(n, ".msi"))
     End Sub
 
     ''' <summary>Size of the database file after many orders were written and deleted again.</summary>
