@@ -71,6 +71,7 @@ Partial Public Class StartMenu
 
 
     Private Sub zurück_Click(sender As Object, e As EventArgs) Handles zurück.Click
+        Dim gezeigt As Object = Nothing
         ' posi is shared by vor, zurück, ivor and izurueck. Whichever filter opened the recordset
         ' first stays in use until Neu or Aendern clear posi, so switching between normal and
         ' generated orders does not reopen the query.
@@ -86,6 +87,8 @@ Partial Public Class StartMenu
             AuftTab.MoveLast()
             GoTo weiter1
         End If
+        ' The shown order, which the cursor returns to when only generated orders lie before it.
+        If Not (AuftTab.EOF Or AuftTab.BOF) Then gezeigt = AuftTab.Bookmark
 weiter0:
         'Positionierung auf der Zeile
         If AuftTab.RecordCount > 0 And Not AuftTab.BOF And z_sch Then AuftTab.MovePrevious()
@@ -94,7 +97,10 @@ weiter1:
             AuftTab.MoveFirst()
             ' Reaching the start is final only when the first row is a generated order. Otherwise
             ' the first row is shown as a normal order.
-            If AuftTab.Fields("MEXNr").Value.ToString.Length >= 5 AndAlso AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) = "Gener" Then Exit Sub
+            If AuftTab.Fields("MEXNr").Value.ToString.Length >= 5 AndAlso AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) = "Gener" Then
+                If gezeigt IsNot Nothing Then AuftTab.Bookmark = gezeigt
+                Exit Sub
+            End If
         End If
         ' z_sch must be set before the Gener check, or weiter0 would not step back and the loop
         ' would repeat the same row.
@@ -115,6 +121,7 @@ weiter1:
     End Sub
 
     Private Sub vor_Click(sender As Object, e As EventArgs) Handles vor.Click
+        Dim gezeigt As Object = Nothing
         If Not posi Then
             If AuftTab.State = ADODB.ObjectStateEnum.adStateOpen Then AuftTab.Close()
             AuftTab.Open("Select * from Auftrag where (Sendkz=false or Sendkz is null) and not AuftDat is null")
@@ -123,17 +130,19 @@ weiter1:
             AuftTab.MoveFirst()
             GoTo weiter1
         End If
+        If Not (AuftTab.EOF Or AuftTab.BOF) Then gezeigt = AuftTab.Bookmark
 weiter0:
         'Positionierung auf der Zeile
         If AuftTab.RecordCount > 0 And Not AuftTab.EOF And v_sch Then AuftTab.MoveNext()
 weiter1:
         If AuftTab.EOF Then                     'wenn letzter erreicht
             AuftTab.MoveLast()
+            If gezeigt IsNot Nothing Then AuftTab.Bookmark = gezeigt
             Exit Sub
         End If
         v_sch = True
-        ' Same skip as in zurück. If only generated orders follow, the loop runs to EOF and leaves
-        ' the shown order unchanged.
+        ' Same skip as in zurück. If only generated orders follow, the loop runs to EOF, leaves
+        ' the shown order unchanged and puts the cursor back on it.
         If AuftTab.Fields("MEXNr").Value.ToString.Length >= 5 AndAlso AuftTab.Fields("MEXNr").Value.ToString.Substring(0, 5) = "Gener" Then GoTo weiter0
         z_sch = True 'mitgehen mit zurücksuchen
         aend_alt = False

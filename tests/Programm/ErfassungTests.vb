@@ -189,6 +189,16 @@ Public Class ErfassungTests
         Assert.AreEqual("Auftrag wirklich löschen", LetzteMeldung())
         Assert.AreEqual(0, Abfrage("select * from Auftrag where MEXNr = '099471110901'").Rows.Count)
         Assert.AreEqual("", Hole(Function() F.StartMenu.EName.Text))
+        ' ">" past the last order, when only a generated order follows, keeps the shown order the one deleted
+        Auftrag("099471110902", "Löschen Weiter")
+        Auftrag("Gener90902", "Generiert")
+        Oeffnen("099471110902")
+        Tu(Sub() F.StartMenu.vor.PerformClick())
+        Antwort("Yes")
+        Tu(Sub() F.StartMenu.Loeschen.PerformClick())
+        Assert.AreEqual(0, Abfrage("select * from Auftrag where MEXNr = '099471110902'").Rows.Count)
+        Assert.AreEqual(1, Abfrage("select * from Auftrag where MEXNr = 'Gener90902'").Rows.Count)
+        Abfrage("delete from Auftrag where MEXNr = 'Gener90902'")
     End Sub
 
     <Test>
