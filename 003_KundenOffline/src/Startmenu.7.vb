@@ -168,10 +168,11 @@ weiter1:
         v_sch = True 'mitgehen mit Zurücksuchen
         aend_alt = False
         ' Unlike vor and zurück, this marks the record as changed. It also neither clears the
-        ' input nor updates auft_ind or Kopieren.
+        ' input nor updates Kopieren. auft_ind is the order that a save writes to.
         aend = True
         Eingabe_Sperren()
         Einlesen()
+        auft_ind = AuftTab.Bookmark
     End Sub
 
     Private Sub ivor_Click(sender As Object, e As EventArgs) Handles ivor.Click
@@ -193,6 +194,7 @@ weiter1:
             aend = True
             Eingabe_Sperren()
             Einlesen()
+            auft_ind = AuftTab.Bookmark
         End If
     End Sub
 

@@ -216,5 +216,25 @@ Public Class ImportTests
         Assert.AreEqual(0, Abfrage("select MEXNr from Auftrag where MEXNr = 'Gener08036'").Rows.Count)
         Assert.AreEqual(Naechste(paket), Frei("Paket"))
         Tu(Sub() F.StartMenu.Neu.PerformClick())
+        ' opened with "Importierte Aufträge >" after "<" showed another order, the save goes to the generated one
+        Abfrage("insert into Auftrag (MEXNr, Ref1, ANr, AName, ALKZ, APLZ, AOrt, EName, EStrasse, EHnr, ELKZ, EPLZ, EOrt, Gewicht," &
+                " Packstueck, VArt, AuftDat, EVon, EBis, SendKZ, SendKZ2) select column1, column3, '4711', 'Muster Versand GmbH'," &
+                " 'D', '01187', 'Dresden', column2, 'Marktplatz', '5', 'D', '04109', 'Leipzig', 3, 1, 'Paket', @p0, @p1, @p2, 0, 0" &
+                " from (values ('099471103601', 'Vorher Gezeigt', 'IMP-F-2'), ('Gener08037', 'Import Weiter', 'IMP-F-3'))",
+                Date.Today, #1899-12-30 08:00#, #1899-12-30 18:00#)
+        Tu(Sub()
+               With F.StartMenu
+                   .VArt.SelectedIndex = 0 : .Neu.PerformClick()
+                   .zurück.PerformClick()
+                   ' shown at a start with generated orders
+                   .ivor.Visible = True
+                   .ivor.PerformClick()
+                   .AdrCtrl.Checked = False
+                   .Speichern.PerformClick()
+                   .Neu.PerformClick()
+               End With
+           End Sub)
+        t = Auftraege("IMP-F")
+        Assert.AreEqual({"099471103601", "Vorher Gezeigt", Naechste(paket), "Import Weiter"}, {t.Rows(1)(0), t.Rows(1)(1), t.Rows(2)(0), t.Rows(2)(1)})
     End Sub
 End Class
